@@ -19,7 +19,7 @@ Public Class DeclarationEditorForm
         End Select
     End Sub
 
-    Private Sub CCajaTextoDocumento1_Salir(ByVal sender As Object, ByVal e As System.EventArgs) Handles CCajaTextoDocumento1.Salir
+    Private Sub CCajaTextoDocumento1_Salir(ByVal sender As Object, ByVal e As System.EventArgs) Handles CCajaTextoDocumento1.Leave
         Dim Documento As String
         Documento = AppGlobals.Declaracion.zu(CCajaTextoDocumento1.Texto, CCajaTextoDocumento1.TipoDocumento)
         If Not Documento = "" Then

@@ -38,7 +38,7 @@ Public Class RecordPanel
             End Select
         End With
     End Sub
-    Private Sub xagregar() Handles CListview1.Insertar_click
+    Private Sub xagregar() Handles CListview1.EvtInsertar
         Dim frmformulario As PersonDialog
         Dim item As ListViewItem
         Dim num_actores As Integer
@@ -91,7 +91,7 @@ Public Class RecordPanel
             End With
         Loop
     End Sub
-    Private Sub modificar() Handles CListview1.Editar_click
+    Private Sub modificar() Handles CListview1.EvtEditar
         Dim frmformulario As New PersonDialog
         Dim item As ListViewItem
         Dim ctrl As Control
@@ -189,7 +189,7 @@ Public Class RecordPanel
         End With
     End Sub
 
-    Private Sub eliminar() Handles CListview1.Eliminar_click
+    Private Sub eliminar() Handles CListview1.EvtEliminar
         If MessageBox.Show("¿Usted de desea eliminar esta declaración?", "Eliminar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
                 Dim songs = CListview1.ListView1.SelectedItems(0).Text
@@ -209,7 +209,7 @@ Public Class RecordPanel
 
     End Sub
 
-    Private Sub eliminartodo() Handles CListview1.EliminarTodo_click
+    Private Sub eliminartodo() Handles CListview1.EvtEliminarTodo
         If MessageBox.Show("¿Usted de desea eliminar toda la relación de esta declaración?", "Eliminar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             AppGlobals.Declaracion.vs()
             Me.CListview1.ListView1.Items.Clear()
