@@ -20,7 +20,7 @@ Partial Public Class AddressBookControl
     End Sub
 
     'Alta de descriptora
-    Private Sub alta()
+    Private Sub alta() Handles CListview1.EvtInsertar
         Dim lst As ListView
         Dim it As ListViewItem
         Dim E As AddressForm
@@ -68,7 +68,7 @@ Partial Public Class AddressBookControl
     End Sub
 
     'Modificación
-    Private Sub modificacion()
+    Private Sub modificacion() Handles CListview1.EvtEditar
         Dim it As ListViewItem
 
         Dim E As AddressForm
@@ -122,7 +122,7 @@ Partial Public Class AddressBookControl
     End Sub
 
     'Eliminación
-    Private Sub eliminacion()
+    Private Sub eliminacion() Handles CListview1.EvtEliminar
         Dim r As DialogResult
         Dim Err As Exception
         r = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -142,7 +142,7 @@ Partial Public Class AddressBookControl
         End Select
     End Sub
 
-    Private Sub eliminacionestodos()
+    Private Sub eliminacionestodos() Handles CListview1.EvtEliminarTodo
         Dim r As DialogResult
         Dim Err As Exception
         r = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)

@@ -24,7 +24,7 @@ Public Class AddressListControl
 
     End Sub
 
-    Private Sub InsertarDatos()
+    Private Sub InsertarDatos() Handles CListview1.EvtInsertar
         Do
             'Llamado a la ventana de inserción
             Dim f As New AddressEditForm
@@ -78,7 +78,7 @@ Public Class AddressListControl
         Loop
     End Sub
 
-    Private Sub Editar()
+    Private Sub Editar() Handles CListview1.EvtEditar
         Dim f As New AddressEditForm
         With f
             .Text = Titulo
@@ -153,7 +153,7 @@ Public Class AddressListControl
         End With
 
     End Sub
-    Private Sub Eliminar()
+    Private Sub Eliminar() Handles CListview1.EvtEliminar
         Dim opcion As DialogResult
 
         opcion = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -172,7 +172,7 @@ Public Class AddressListControl
             End Try
         End If
     End Sub
-    Private Sub EliminarTodos()
+    Private Sub EliminarTodos() Handles CListview1.EvtEliminarTodo
         Dim opcion As DialogResult
 
         opcion = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)

@@ -4,7 +4,7 @@ Public Class AuditPanel
         IsCoauditChecked = chkCoauditoria.Checked
     End Function
 
-    Private Sub ResetEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetEntries(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCoauditoria.CheckedChanged
         Panel1.Enabled = chkCoauditoria.Checked
         CCajaTextoROAC1.Texto = String.Empty
         CCajaTexto1.Texto = String.Empty

@@ -34,7 +34,7 @@ Public Class DeclarationListControl
                                              0, StringDecoder.DecodeString("")})
     End Sub
 
-    Private Sub Insertar()
+    Private Sub Insertar() Handles CListview1.EvtInsertar
         Dim Frm As New AuditorStaffCaptureForm
         With Frm
             .Text = Titulo
@@ -52,7 +52,7 @@ Public Class DeclarationListControl
                     lvi.SubItems.Add(Frm.CComboDescriptora1.Valor)
                     lvi.SubItems.Add(Frm.CCajaPeriodo1.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo1.Hasta)
                     lvi.SubItems.Add(Frm.CCajaTextoDocumentoSociedad1.Texto)
-                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck1.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
+                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck1.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
                     lvi.SubItems.Add(Frm.CCajaPeriodoCheck1.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck1.Hasta)
                     If Frm.CComboDescriptora2.Valor = StringDecoder.DecodeString("/İ") Then
                         lvi.SubItems.Add(StringDecoder.DecodeString(""))
@@ -61,7 +61,7 @@ Public Class DeclarationListControl
                     End If
                     lvi.SubItems.Add(Frm.CCajaPeriodo2.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo2.Hasta)
                     lvi.SubItems.Add(Frm.CCajaTextoDocumentoSociedad2.Texto)
-                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck2.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
+                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck2.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
                     lvi.SubItems.Add(Frm.CCajaPeriodoCheck2.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck2.Hasta)
                     If Frm.CComboDescriptora3.Valor = StringDecoder.DecodeString("/İ") Then
                         lvi.SubItems.Add(StringDecoder.DecodeString(""))
@@ -70,7 +70,7 @@ Public Class DeclarationListControl
                     End If
                     lvi.SubItems.Add(Frm.CCajaPeriodo3.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo3.Hasta)
                     lvi.SubItems.Add(Frm.CCajaTextoDocumentoSociedad3.Texto)
-                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck3.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
+                    lvi.SubItems.Add(IIf(Frm.CCajaPeriodoCheck3.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString)
                     lvi.SubItems.Add(Frm.CCajaPeriodoCheck3.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck3.Hasta)
                     lvi.Tag = CListview1.ListView1.Items.Count
                     lvi.Selected = True
@@ -83,14 +83,14 @@ Public Class DeclarationListControl
         End With
     End Sub
 
-    Private Sub Editar()
+    Private Sub Editar() Handles CListview1.EvtEditar
         Dim Frm As New AuditorStaffCaptureForm
         With Frm
             .Text = Titulo
             .lblTitulo.Text = Titulo
             .ModoEditar = True
             With CListview1.ListView1.SelectedItems.Item(0)
-                Frm.CCajaTextoDocumento1.Texto_TipoDocumento(CInt(.SubItems.Item(1).Text), .Text)
+                Frm.CCajaTextoDocumento1.SetDocument(CInt(.SubItems.Item(1).Text), .Text)
                 Frm.CCajaTextoROACa1.Texto = .SubItems.Item(2).Text
                 Frm.CCajaTextoNombre.Texto = .SubItems.Item(3).Text
                 Frm.CCajaTextoApellidos.Texto = .SubItems.Item(4).Text
@@ -144,7 +144,7 @@ Public Class DeclarationListControl
                         .SubItems.Item(6).Text = CStr(Frm.CComboDescriptora1.Valor)
                         .SubItems.Item(7).Text = Frm.CCajaPeriodo1.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo1.Hasta
                         .SubItems.Item(8).Text = Frm.CCajaTextoDocumentoSociedad1.Texto
-                        .SubItems.Item(9).Text = IIf(Frm.CCajaPeriodoCheck1.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
+                        .SubItems.Item(9).Text = IIf(Frm.CCajaPeriodoCheck1.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
                         .SubItems.Item(10).Text = Frm.CCajaPeriodoCheck1.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck1.Hasta
                         If Frm.CComboDescriptora2.Valor = StringDecoder.DecodeString("/İ") Then
                             .SubItems.Item(11).Text = StringDecoder.DecodeString("")
@@ -153,7 +153,7 @@ Public Class DeclarationListControl
                         End If
                         .SubItems.Item(12).Text = Frm.CCajaPeriodo2.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo2.Hasta
                         .SubItems.Item(13).Text = Frm.CCajaTextoDocumentoSociedad2.Texto
-                        .SubItems.Item(14).Text = IIf(Frm.CCajaPeriodoCheck2.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
+                        .SubItems.Item(14).Text = IIf(Frm.CCajaPeriodoCheck2.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
                         .SubItems.Item(15).Text = Frm.CCajaPeriodoCheck2.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck2.Hasta
                         If Frm.CComboDescriptora3.Valor = StringDecoder.DecodeString("/İ") Then
                             .SubItems.Item(16).Text = StringDecoder.DecodeString("")
@@ -162,7 +162,7 @@ Public Class DeclarationListControl
                         End If
                         .SubItems.Item(17).Text = Frm.CCajaPeriodo3.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodo3.Hasta
                         .SubItems.Item(18).Text = Frm.CCajaTextoDocumentoSociedad3.Texto
-                        .SubItems.Item(19).Text = IIf(Frm.CCajaPeriodoCheck3.Esta, StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
+                        .SubItems.Item(19).Text = IIf(Frm.CCajaPeriodoCheck3.IsRangeChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")).ToString
                         .SubItems.Item(20).Text = Frm.CCajaPeriodoCheck3.Desde & StringDecoder.DecodeString("#įȡ") & Frm.CCajaPeriodoCheck3.Hasta
                         .Selected = True
                         .Focused = True
@@ -173,7 +173,7 @@ Public Class DeclarationListControl
         End With
     End Sub
 
-    Private Sub Eliminar()
+    Private Sub Eliminar() Handles CListview1.EvtEliminar
         Select Case MessageBox.Show(StringDecoder.DecodeString(""), _
                                     StringDecoder.DecodeString(""), _
                                     MessageBoxButtons.YesNo, _
@@ -190,7 +190,7 @@ Public Class DeclarationListControl
         End Select
     End Sub
 
-    Private Sub EliminarTodo()
+    Private Sub EliminarTodo() Handles CListview1.EvtEliminarTodo
         Select Case MessageBox.Show(StringDecoder.DecodeString(""), _
                                     StringDecoder.DecodeString(""), _
                                     MessageBoxButtons.YesNo, _

@@ -33,7 +33,7 @@ Public Class DeclarationsControl
     End Sub
 
 #Region "Botones"
-    Private Sub nuevo()
+    Private Sub nuevo() Handles CListview1.EvtInsertar
         Dim numFilas As Integer = AppGlobals.Declaracion.BuildFilterTable().Rows.Count
         Dim i As Integer = 0
         While numFilas > i
@@ -44,7 +44,7 @@ Public Class DeclarationsControl
             Exit Sub
         End While
 
-        Dim frm As New DeclarationForm
+        Dim frm As New ReportEntryForm
         With frm
             .Text = Me.Titulo
             .ModoEditar = False
@@ -90,7 +90,7 @@ Public Class DeclarationsControl
                     nuevoItem.SubItems.Add(frm.CCajaTextoROACa1.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCajaTextoFirmante.Texto)
 
 
-                    nuevoItem.SubItems.Add(IIf(frm.CCoAuditoria1.IsCoAuditing(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")))
+                    nuevoItem.SubItems.Add(IIf(frm.CCoAuditoria1.IsCoauditChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")))
                     nuevoItem.SubItems.Add(frm.CCoAuditoria1.CCajaTextoROAC1.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto1.Texto)
                     nuevoItem.SubItems.Add(frm.CCoAuditoria1.CCajaTextoROAC2.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto2.Texto)
                     nuevoItem.SubItems.Add(frm.CCoAuditoria1.CCajaTextoROAC3.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto3.Texto)
@@ -132,8 +132,8 @@ Public Class DeclarationsControl
 
     End Sub
 
-    Private Sub modificar()
-        Dim frm As New DeclarationForm
+    Private Sub modificar() Handles CListview1.EvtEditar
+        Dim frm As New ReportEntryForm
         With frm
             .Text = Me.Titulo
             .ModoEditar = True
@@ -250,7 +250,7 @@ Public Class DeclarationsControl
 
 
 
-                    sel.SubItems(22).Text = IIf(frm.CCoAuditoria1.IsCoAuditing(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString(""))
+                    sel.SubItems(22).Text = IIf(frm.CCoAuditoria1.IsCoauditChecked(), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString(""))
                     sel.SubItems(23).Text = frm.CCoAuditoria1.CCajaTextoROAC1.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto1.Texto
                     sel.SubItems(24).Text = frm.CCoAuditoria1.CCajaTextoROAC2.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto2.Texto
                     sel.SubItems(25).Text = frm.CCoAuditoria1.CCajaTextoROAC3.Texto & StringDecoder.DecodeString("#įȡ") & frm.CCoAuditoria1.CCajaTexto3.Texto
@@ -328,7 +328,7 @@ Public Class DeclarationsControl
     End Sub
 
 
-    Private Sub eliminar()
+    Private Sub eliminar() Handles CListview1.EvtEliminar
         Dim resp As DialogResult = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If resp = Windows.Forms.DialogResult.Yes Then
             Try
@@ -347,7 +347,7 @@ Public Class DeclarationsControl
         End If
     End Sub
 
-    Private Sub eliminarTodo()
+    Private Sub eliminarTodo() Handles CListview1.EvtEliminarTodo
         Dim resp As DialogResult = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If resp = Windows.Forms.DialogResult.Yes Then
             Try

@@ -91,7 +91,7 @@ Public Class DocumentLinkForm
         Me.Close()
     End Sub
 
-    Private Sub btnOpcion1_Click(sender As Object, e As EventArgs)
+    Private Sub btnOpcion1_Click(sender As Object, e As EventArgs) Handles btnOpcion1.Click
 
         Dim buscador = New ItemPickerForm("rhdocumento")
         With buscador
@@ -113,7 +113,7 @@ Public Class DocumentLinkForm
 
     End Sub
 
-    Private Sub btnOpcion2_Click(sender As Object, e As EventArgs)
+    Private Sub btnOpcion2_Click(sender As Object, e As EventArgs) Handles btnOpcion2.Click
         Dim buscador = New ItemPickerForm("rhempresa")
         With buscador
             .columnas = {0, "Documento", 150, "Razon Social", 460, ""}

@@ -95,7 +95,7 @@ Public Class DocumentListControl
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras1.Texto = .SubItems(9).Text
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoH2.Texto = .SubItems(10).Text
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras2.Texto = .SubItems(11).Text
-                frmedit.COtroTipoDeTrabajo1.BuscarDescripcionTipoTrabajo()
+                frmedit.COtroTipoDeTrabajo1.RecalculateTotals()
                 frmedit.CheckBox1.Checked = (.SubItems(12).Text = StringDecoder.DecodeString("Y"))
                 frmedit.btnAceptar.Visible = Not frmedit.CheckBox1.Checked
                 frmedit.COtroTipoDeTrabajo1.Obligatorio = Not frmedit.CheckBox1.Checked

@@ -20,7 +20,7 @@ Public Class ElapsedTimer
         tiempoFormato = Right(StringDecoder.DecodeString("2ı") & Tiempo.Hours, 2) & StringDecoder.DecodeString(";") & Right(StringDecoder.DecodeString("2ı") & Tiempo.Minutes, 2) & StringDecoder.DecodeString(";") & _
         Right(StringDecoder.DecodeString("2ı") & Tiempo.Seconds, 2) & StringDecoder.DecodeString("/") & Right(StringDecoder.DecodeString("3Ĳȱ") & Tiempo.Milliseconds, 3)
     End Sub
-    Private Sub TimerElapsed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerElapsed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrTiempo.Tick
 
     End Sub
 

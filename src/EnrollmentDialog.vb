@@ -14,7 +14,7 @@ Public Class EnrollmentDialog
         End With
     End Sub
 
-    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         If chkinscripcion.Checked = False And _Cuantos > 0 Then
             btnAceptar.Enabled = False
             MessageBox.Show("No puedes eliminar la nota, hay notas en el producto", "Sistema de cálculo", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -30,7 +30,7 @@ Public Class EnrollmentDialog
 
     End Sub
 
-    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

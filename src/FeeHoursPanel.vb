@@ -24,7 +24,7 @@ Public Class FeeHoursPanel
 #End Region
 
 #Region "Declaración de Eventos"
-    Private Sub ActualizarTextoHonorarios(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActualizarTextoHonorarios(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UcCajaTextoNumericoH0.Leave, UcCajaTextoNumericoH1.Leave, UcCajaTextoNumericoH2.Leave
         If UcCajaTextoNumericoH0.Texto = "" Then
             UcCajaTextoNumericoH0.Texto = "1"
         End If
@@ -37,7 +37,7 @@ Public Class FeeHoursPanel
         Honorarios = Convert.ToDouble(Convert.ToDecimal(UcCajaTextoNumericoH0.Texto) + Convert.ToDecimal(UcCajaTextoNumericoH1.Texto) + Convert.ToDecimal(UcCajaTextoNumericoH2.Texto))
         CEtiquetaH.Texto = Honorarios.ToString
     End Sub
-    Private Sub ActualizarTextoHoras(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActualizarTextoHoras(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UcCajaTextoNumericoHoras0.Leave, UcCajaTextoNumericoHoras1.Leave, UcCajaTextoNumericoHoras2.Leave
         If UcCajaTextoNumericoHoras0.Texto = "" Then
             UcCajaTextoNumericoHoras0.Texto = "1"
         End If

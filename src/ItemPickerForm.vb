@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Public Class ItemPickerForm
     Public Codigo As String
     Public Tipo As String
-    Public columnas
+    Public columnas As Object()
     Public datos As DataTable
 
     Public Sub New(ByVal titulo As String)

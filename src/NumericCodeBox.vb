@@ -58,11 +58,11 @@ Public Class NumericCodeBox
 
     End Sub
 
-    Private Sub UcCajaTextoNumerico1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UcCajaTextoNumerico1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcCajaTextoNumerico1.GotFocus
         UcCajaTextoNumerico1.Tag = Texto
     End Sub
 
-    Private Sub UcCajaTextoNumerico1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UcCajaTextoNumerico1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcCajaTextoNumerico1.LostFocus
         If UcCajaTextoNumerico1.Tag = Texto Then
         Else
             UcCajaTextoNumerico1.Tag = Texto

@@ -143,7 +143,7 @@ Public Class RecordListControl
         End If
     End Sub
 
-    Sub LoadColumns(ByVal Parametros As Object())
+    Sub LoadColumns(ByVal ParamArray Parametros As Object())
         Dim tmp As Object
         Dim Titulos() As String
         ReDim Titulos((Parametros.Length / 2) - 1)
@@ -195,7 +195,7 @@ Public Class RecordListControl
         End If
     End Sub
 
-    Private Sub EditarSeleccionado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditarSeleccionado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         LinkLabel3_LinkClicked(Nothing, Nothing)
     End Sub
 

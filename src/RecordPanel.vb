@@ -110,7 +110,7 @@ Public Class RecordPanel
             .ModoEditar = True
 
             item = CListview1.ListView1.SelectedItems(0)
-            frmformulario.CCajaTextoDocumento1.ed(CType(item.SubItems.Item(1).Text, Integer), CStr(item.Text))
+            frmformulario.CCajaTextoDocumento1.SetDocument(CType(item.SubItems.Item(1).Text, Integer), CStr(item.Text))
 
             frmformulario.CCajaTextoNombre.Texto = item.SubItems.Item(2).Text
 

@@ -22,7 +22,7 @@ Public Class RecordsPanel
 
     End Sub
 
-    Private Sub lnkVerTipo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkVerTipo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkModificar.LinkClicked
         Dim f As New EnrollmentDialog
         With f
             .Text = Titulo
@@ -38,7 +38,7 @@ Public Class RecordsPanel
         End With
     End Sub
 
-    Private Sub lnkTipoAgregar()
+    Private Sub lnkTipoAgregar() Handles CListview1.EvtInsertar
         Dim f As New DeclarationEditForm
         With f
             .Text = Titulo
@@ -68,7 +68,7 @@ Public Class RecordsPanel
         End With
     End Sub
 
-    Private Sub lnkTipoModificar()
+    Private Sub lnkTipoModificar() Handles CListview1.EvtEditar
         Dim f As New DeclarationEditForm
         With f
             .Text = Titulo
@@ -99,7 +99,7 @@ Public Class RecordsPanel
         End With
     End Sub
 
-    Private Sub lnkEliminar()
+    Private Sub lnkEliminar() Handles CListview1.EvtEliminar
         Dim r = MessageBox.Show("¿Está seguro que desea eliminar el elemento seleccionado de la lista ?", _
         "Eliminar", _
                                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -116,7 +116,7 @@ Public Class RecordsPanel
         End Select
     End Sub
 
-    Private Sub lnkEliminarTodos()
+    Private Sub lnkEliminarTodos() Handles CListview1.EvtEliminarTodo
         Dim r = MessageBox.Show("¿Está seguro que desea eliminar todos los elementos de la lista ?", _
             "Eliminar", _
                                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question)

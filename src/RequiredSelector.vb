@@ -190,6 +190,24 @@ Public Class RequiredSelector
             Return CType(Me.ComboBox1.SelectedItem, System.Data.DataRowView).Item(1)
         End Get
     End Property
+    Public Property Valor() As Object
+        Get
+            If Me.ComboBox1.SelectedValue Is Nothing OrElse Me.ComboBox1.SelectedValue.ToString = "-1" Then
+                Return ""
+            End If
+            Return Me.ComboBox1.SelectedValue
+        End Get
+        Set(ByVal value As Object)
+            If value Is Nothing Then value = -1
+            Me.ComboBox1.SelectedValue = value
+        End Set
+    End Property
+    Public Function GetErrorMessage() As String
+        If Me.Obligatorio AndAlso HasNoValue() Then
+            Return Me.ObligatorioMensaje & vbCr
+        End If
+        Return String.Empty
+    End Function
     Public Property Obligatorio() As Boolean
         Get
             Return _Obligatorio
@@ -214,7 +232,7 @@ Public Class RequiredSelector
             Return False
         End If
     End Function
-    Private Sub evtcmb(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub evtcmb(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         RaiseEvent EvtCambiado(Me.Valor)
     End Sub
     Private Sub fondoBlanco()

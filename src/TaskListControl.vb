@@ -17,7 +17,7 @@ Public Class TaskListControl
     End Sub
 
 
-    Private Sub AddEntry()
+    Private Sub AddEntry() Handles CListview1.EvtInsertar
 
         Dim frm As New EntryDialog
         With frm
@@ -69,7 +69,7 @@ Public Class TaskListControl
     End Sub
 
 
-    Private Sub DeleteSelected()
+    Private Sub DeleteSelected() Handles CListview1.EvtEliminar
 
         If MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
@@ -84,7 +84,7 @@ Public Class TaskListControl
     End Sub
 
 
-    Private Sub DeleteAll()
+    Private Sub DeleteAll() Handles CListview1.EvtEliminarTodo
 
         If MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             AppGlobals.Declaracion.vr()

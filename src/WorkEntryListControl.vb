@@ -78,7 +78,7 @@ Public Class WorkEntryListControl
             .Text = Me.Titulo
             .ModoEditar = True
             With Me.CListview1.ListView1.SelectedItems.Item(0)
-                yy.CCajaTextoDocumento1.EstablecerDocumento(.SubItems.Item(1).Text, .Text)
+                yy.CCajaTextoDocumento1.SetDocument(.SubItems.Item(1).Text, .Text)
                 yy.CEtiquetaRazonSocial.Texto = .SubItems.Item(2).Text
                 yy.COtroTipoDeTrabajo1.UcCajaTextoNumericoH0.Texto = .SubItems.Item(3).Text
                 yy.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras0.Texto = .SubItems.Item(4).Text
@@ -86,7 +86,7 @@ Public Class WorkEntryListControl
                 yy.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras1.Texto = .SubItems.Item(6).Text
                 yy.COtroTipoDeTrabajo1.UcCajaTextoNumericoH2.Texto = .SubItems.Item(7).Text
                 yy.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras2.Texto = .SubItems.Item(8).Text
-                yy.COtroTipoDeTrabajo1.Recalcular()
+                yy.COtroTipoDeTrabajo1.RecalculateTotals()
 
             End With
             .ShowDialog()
