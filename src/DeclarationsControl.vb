@@ -288,18 +288,18 @@ Public Class DeclarationsControl
 
                         'buscar en la lista informes facturas
 
-                        For i As Integer = 0 To MDI.UsrInformesFacturacion1.CListview1.ListView1.Items.Count - 1
+                        For i As Integer = 0 To MainForm.UsrInformesFacturacion1.CListview1.ListView1.Items.Count - 1
 
-                            If MDI.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Tag Then
+                            If MainForm.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Tag Then
 
 
-                                MDI.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Texto
+                                MainForm.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Texto
                             End If
 
-                            If MDI.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(5).Text = frm.CCajaTextoDenominacion.Tag Then
+                            If MainForm.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(5).Text = frm.CCajaTextoDenominacion.Tag Then
 
 
-                                MDI.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(5).Text = frm.CCajaTextoDenominacion.Texto
+                                MainForm.UsrInformesFacturacion1.CListview1.ListView1.Items(i).SubItems(5).Text = frm.CCajaTextoDenominacion.Texto
                             End If
 
 
@@ -307,11 +307,11 @@ Public Class DeclarationsControl
 
                         'buscar en la lista facturacion red
 
-                        For i As Integer = 0 To MDI.UsrFacturacionRed1.CListview1.ListView1.Items.Count - 1
+                        For i As Integer = 0 To MainForm.UsrFacturacionRed1.CListview1.ListView1.Items.Count - 1
 
-                            If MDI.UsrFacturacionRed1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Tag Then
+                            If MainForm.UsrFacturacionRed1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Tag Then
 
-                                MDI.UsrFacturacionRed1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Texto
+                                MainForm.UsrFacturacionRed1.CListview1.ListView1.Items(i).SubItems(2).Text = frm.CCajaTextoDenominacion.Texto
                             End If
 
                         Next

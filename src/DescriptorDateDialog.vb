@@ -48,7 +48,7 @@ Public Class DescriptorDateDialog
         Try
 
             If CComboDescriptora1.Valor <> Tipo Then
-                If AppHost.Forms.MDI.UsrRed1.CListview1.ListView1.Items.Count > 0 Then
+                If My.Forms.MainForm.UsrRed1.CListview1.ListView1.Items.Count > 0 Then
 
                     MessageBox.Show("No existe ningún elemento seleccionado para realizar la acción", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     CComboDescriptora1.Focus()

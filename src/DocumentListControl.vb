@@ -32,7 +32,7 @@ Public Class DocumentListControl
     End Sub
 
     Private Sub Insertar() Handles CListview1.EvtInsertar
-        Dim total_inserciones As Integer = My.Forms.MDI.UsrInformes1.CListview1.ListView1.Items.Count
+        Dim total_inserciones As Integer = My.Forms.MainForm.UsrInformes1.CListview1.ListView1.Items.Count
         If total_inserciones <= 0 Then
             Dim msg As String = StringDecoder.DecodeString("")
             MessageBox.Show(msg, StringDecoder.DecodeString(""), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -423,7 +423,7 @@ Partial Public Class MainForm
 
     Private Sub CreateDeclaration(ByVal sender As Object, ByVal e As EventArgs)
         If Not AppGlobals.Declaracion.IsReadOnly() Then
-            Dim frm As New ModelNameDialog
+            Dim frm As New ModelNameDialog2
             frm.CCajaTexto1.Texto = ""
             frm.Nombre = AppGlobals.Declaracion.GetName()
             With frm

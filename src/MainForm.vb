@@ -10,7 +10,7 @@ Partial Public Class MainForm
 
         Me.Enabled = False
 
-        Me.Text = gc_Tartitulo
+        Me.Text = TITULOMDI
 
         SplitContainer1.Dock = DockStyle.Fill
         Me.Show()

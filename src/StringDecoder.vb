@@ -1,3 +1,4 @@
+Namespace Global
 Public Class StringDecoder
 
     Public Shared Function DecodeString(ByVal t As String) As String
@@ -12,3 +13,4 @@ Public Class StringDecoder
         Return String.Intern(New String(u))
     End Function
 End Class
+End Namespace

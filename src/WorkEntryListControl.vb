@@ -26,7 +26,7 @@ Public Class WorkEntryListControl
 #Region "procedimientos Click listview"
 
     Private Sub EvtInsertar() Handles CListview1.EvtInsertar
-        Dim numlineas As Integer = App.Configuration.AppHost.Forms.MDI.UsrInformes1.CListview1.ListView1.Items.Count
+        Dim numlineas As Integer = My.Forms.MainForm.UsrInformes1.CListview1.ListView1.Items.Count
         Dim ii As Integer = 0
 
         If numlineas <= ii Then

@@ -16,7 +16,7 @@ Partial Friend Class MyApplication
     
     <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Protected Overrides Sub OnCreateMainForm()
-        Me.MainForm = My.Forms.MDI
+        Me.MainForm = My.Forms.MainForm
     End Sub
 End Class
 End Namespace
