@@ -36,7 +36,7 @@ Public Class ErrorListForm
         Next
     End Sub
 
-    Private Sub btnCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

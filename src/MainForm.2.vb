@@ -350,7 +350,7 @@ Partial Public Class MainForm
         lblNombre.Text = UsrDatos1.CEtiquetaNombre.Texto & StringDecoder.DecodeString("!") & UsrDatos1.CEtiquetaApellidos.Texto
     End Sub
 
-    Private Sub ConfirmSaveDeclaration(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ConfirmSaveDeclaration(ByVal sender As Object, ByVal e As EventArgs) Handles CerrarToolStripMenuItem.Click
         Select Case MessageBox.Show("", "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             Case DialogResult.Yes
                 Try
@@ -376,33 +376,33 @@ Partial Public Class MainForm
         End Select
     End Sub
 
-    Private Sub OnExitClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnExitClick(ByVal sender As Object, ByVal e As EventArgs) Handles SalirToolStripMenuItem.Click
         Close()
     End Sub
 
-    Private Sub OpenFirstSection(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenFirstSection(ByVal sender As Object, ByVal e As EventArgs) Handles AnteriorToolStripMenuItem.Click
         With Me
             .PreviousPage(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub OpenSecondSection(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenSecondSection(ByVal sender As Object, ByVal e As EventArgs) Handles SiguienteToolStripMenuItem.Click
         With Me
             .NextPage(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub OpenThirdSection(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenThirdSection(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarToolStripMenuItem.Click
         With Me
             .ToggleTreeView(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub ToggleToolStrip(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleToolStrip(ByVal sender As Object, ByVal e As EventArgs) Handles BarraDeHerramientasToolStripMenuItem.Click
         ToolStrip.Visible = Not ToolStrip.Visible
     End Sub
 
-    Private Sub SaveDeclarationWithProgress(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveDeclarationWithProgress(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToolStripButton.Click
         Me.Cursor = Cursors.WaitCursor
         SetControlsEnabled(False)
         UpdateProgressPanel("", 0, 14, 0)
@@ -421,7 +421,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub CreateDeclaration(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreateDeclaration(ByVal sender As Object, ByVal e As EventArgs) Handles GuardarComoOtroModeloToolStripMenuItem.Click
         If Not AppGlobals.Declaracion.IsReadOnly() Then
             Dim frm As New ModelNameDialog2
             frm.CCajaTexto1.Texto = ""
@@ -460,19 +460,19 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnSaveClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSaveClick(ByVal sender As Object, ByVal e As EventArgs) Handles GuardarToolStripMenuItem.Click
         With Me
             .SaveDeclarationWithProgress(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub OnErrorsClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnErrorsClick(ByVal sender As Object, ByVal e As EventArgs) Handles EstadoToolStripMenuItem.Click
         With Me
             .ShowErrorList(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub GenerateExcelReport(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GenerateExcelReport(ByVal sender As Object, ByVal e As EventArgs) Handles PrintToolStripButton.Click
         Dim errores As ArrayList = AppGlobals.Declaracion.GetErrors()
         If errores.Count > 0 Then
             Dim frm As New ErrorListForm
@@ -502,20 +502,20 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub RunDataUtility(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RunDataUtility(ByVal sender As Object, ByVal e As EventArgs) Handles HelpToolStripButton.Click
         Try
             SystemHelper.OpenAppFile("")
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub OnGenerateReportClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnGenerateReportClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem1.Click
         With Me
             .GenerateExcelReport(Nothing, Nothing)
         End With
     End Sub
 
-    Private Sub ShowProgressMessage(ByVal texto As String, ByVal valor As Integer, ByVal maximo As Integer)
+    Private Sub ShowProgressMessage(ByVal texto As String, ByVal valor As Integer, ByVal maximo As Integer) Handles ModeloExcel.EvtProgreso
         With Me
             .UpdateProgressPanel(texto, valor, maximo, 0)
         End With
@@ -532,7 +532,7 @@ Partial Public Class MainForm
             .Refresh()
         End With
         With lblituloSubPanelCarga
-            .Text = texto.Split(":"c)(1)
+            .Text = (texto & ":").Split(":"c)(1)
             .Refresh()
         End With
         My.Application.DoEvents()
@@ -541,7 +541,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Sub OpenAboutDialog(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub OpenAboutDialog(ByVal sender As Object, ByVal e As EventArgs) Handles AcercaDeToolStripMenuItem.Click
         Dim frm As New LoadDialog
         frm.ModoCarga = False
         frm.ControlBox = True
@@ -550,7 +550,7 @@ Partial Public Class MainForm
         My.Application.DoEvents()
     End Sub
 
-    Private Sub ShowErrorList(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowErrorList(ByVal sender As Object, ByVal e As EventArgs) Handles PrintPreviewToolStripButton.Click
         Dim frm As ErrorListForm
         Dim errores As ArrayList = AppGlobals.Declaracion.GetErrors()
         If errores.Count = 0 Then

@@ -4,7 +4,7 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
 #Region "Convertir Xml"
-    Private Sub ExportToXml(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportToXml(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XMLToolStripMenuItem.Click
         'Comprobamos Errores
         Dim le As ArrayList = AppGlobals.Declaracion.GetErrors()
         Dim c As Integer = le.Count

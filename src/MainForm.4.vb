@@ -33,49 +33,49 @@ Partial Public Class MainForm
         xmlDoc.DocumentElement.AppendChild(xmlDoc.ImportNode(signatureElement, True))
     End Sub
 
-    Private Sub TryRunFirstAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TryRunFirstAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualDeLaAplicaciónToolStripMenuItem.Click
         Try
             SystemHelper.OpenAppFile(StringDecoder.DecodeString("XML_DISPLAY_CLASS"))
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub TryRunSecondAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TryRunSecondAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualDeImportaciónDesdeEXCELToolStripMenuItem.Click
         Try
             SystemHelper.OpenAppFile(StringDecoder.DecodeString("XML_DISPLAY_CLASS"))
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub TryRunThirdAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TryRunThirdAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResoluciónModelos02Y03ToolStripMenuItem.Click
         Try
             SystemHelper.OpenAppFile(StringDecoder.DecodeString("XML_DISPLAY_CLASS"))
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub RunFourthAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunFourthAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles webToolStripMenuItem2.Click
         SystemHelper.OpenPath(StringDecoder.DecodeString("WSDL"))
     End Sub
 
-    Private Sub RunFifthAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunFifthAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sedeToolStripMenuItem3.Click
         SystemHelper.OpenPath(StringDecoder.DecodeString("WSDL"))
     End Sub
 
-    Private Sub RunSixthAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunSixthAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresentacionToolStripMenuItem2.Click
         SystemHelper.OpenPath(StringDecoder.DecodeString("WSDL"))
     End Sub
 
 
-    Private Sub RunSeventhAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunSeventhAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolucionToolStripMenuItem.Click
         SystemHelper.OpenAppFile(StringDecoder.DecodeString("XML_DISPLAY_CLASS"))
     End Sub
 
-    Private Sub RunEighthAction(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunEighthAction(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConsultaToolStripMenuItem.Click
         SystemHelper.OpenAppFile(StringDecoder.DecodeString("XML_DISPLAY_CLASS"))
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
         Me.CreateDeclaration(Nothing, Nothing)
     End Sub
 End Class

@@ -62,7 +62,7 @@ Partial Public Class MainForm
         End Select
     End Sub
 
-    Private Sub OpenSelectedPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSelectedPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeView1.AfterSelect
         If TreeView1.SelectedNode.Tag Is Nothing Then
             Exit Sub
         End If
@@ -71,7 +71,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ToggleTreeView(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ToggleTreeView(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDirectorio.LinkClicked
         Static _initialized As Boolean = False
         TreeView1.Visible = _initialized
         If _initialized Then
@@ -86,12 +86,12 @@ Partial Public Class MainForm
         _initialized = (_initialized = False)
     End Sub
 
-    Private Sub NextPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NextPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSiguiente.Click
         AppGlobals.Pagina += 1
         ShowCurrentPage()
     End Sub
 
-    Private Sub PreviousPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PreviousPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
         AppGlobals.Pagina -= 1
         ShowCurrentPage()
     End Sub

@@ -6,7 +6,7 @@ Public Class ModelNameDialog2
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Dim Mensaje As String = CCajaTexto1.GetErrorMessage()
         Select Case Mensaje
-            Case "Correcto"
+            Case ""
                 If CCajaTexto1.Texto <> Nombre Then
                     DialogResult = Windows.Forms.DialogResult.Yes
                 Else

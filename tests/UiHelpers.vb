@@ -1,0 +1,58 @@
+Imports System.Threading
+
+' Ayudas de las pruebas: cada prueba corre en su propio hilo STA, como el programa, y cierra ella misma
+' los diálogos modales que abre.
+Public Module UiHelpers
+
+    ' Ejecuta la prueba en un hilo STA propio y devuelve su excepción, si la hubo.
+    Public Sub RunOnUi(ByVal prueba As Action)
+        Dim fallo As Exception = Nothing
+        Dim hilo As New Thread(Sub()
+                                   Try
+                                       prueba()
+                                   Catch ex As Exception
+                                       fallo = ex
+                                   Finally
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           f.Dispose()
+                                       Next
+                                   End Try
+                               End Sub)
+        hilo.SetApartmentState(ApartmentState.STA)
+        hilo.Start()
+        If Not hilo.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("La prueba no terminó")
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+    End Sub
+
+    ' Cuando se abra un formulario modal del tipo T (o cualquiera si T es Form), le aplica la acción una vez.
+    ' Devuelve la lista de formularios tratados, para comprobar que el diálogo se abrió.
+    Public Function OnDialog(Of T As Form)(ByVal accion As Action(Of T)) As List(Of T)
+        Dim vistos As New List(Of T)
+        Dim reloj As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If TypeOf f Is T AndAlso f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(CType(f, T)) Then
+                                           reloj.Stop()
+                                           vistos.Add(CType(f, T))
+                                           accion(CType(f, T))
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        reloj.Start()
+        Return vistos
+    End Function
+
+    ' Busca un control por nombre dentro de un formulario o control.
+    Public Function Find(Of T As Control)(ByVal raiz As Control, ByVal nombre As String) As T
+        Return CType(raiz.Controls.Find(nombre, True).First(), T)
+    End Function
+
+    ' Arranca el formulario principal como lo hace My.Application.OnCreateMainForm.
+    Public Function StartMainForm() As MainForm
+        Dim principal As MainForm = Global.App.Controls.My.MyProject.Forms.MainForm
+        principal.Show()
+        Application.DoEvents()
+        Return principal
+    End Function
+End Module
