@@ -131,7 +131,7 @@ Partial Public Class AddressBookControl
                 Try
                     Dim Id As Object
                     Id = CListview1.ListView1.SelectedItems(0).SubItems(11).Text
-                    AppGlobals.Declaracion.Eliminacion(CInt(Id))
+                    AppGlobals.Declaracion.DeleteMatchingId(CInt(Id))
 
                     CListview1.ListView1.SelectedItems(0).Remove()
                     CListview1.UpdateCountLabel()
@@ -149,7 +149,7 @@ Partial Public Class AddressBookControl
         Select Case r
             Case Windows.Forms.DialogResult.Yes
                 Try
-                    AppGlobals.Declaracion.Eliminacion()
+                    AppGlobals.Declaracion.ClearRows()
                     CListview1.ListView1.Items.Clear()
                     CListview1.UpdateCountLabel()
                 Catch ex As Exception
@@ -166,7 +166,7 @@ Partial Public Class AddressBookControl
 
     Public Sub LoadRecords()
         Dim dtDescobjects As DataTable
-        dtDescobjects = AppGlobals.Declaracion.Agregoinformes()
+        dtDescobjects = AppGlobals.Declaracion.GetRecordsByIdB()
 
         Dim dr As DataRow
         Dim lst As System.Windows.Forms.ListView

@@ -42,7 +42,7 @@ Public Class AddressEditForm
             Case String.Empty
                 Try
                     If ModoEditar Then
-                        AppGlobals.Declaracion.Modificacion(CEtiquetaId.Texto, chksocial.Checked, chkNotificaciones.Checked, CCajaTextoCp.Texto, _
+                        AppGlobals.Declaracion.UpdateRowById(CEtiquetaId.Texto, chksocial.Checked, chkNotificaciones.Checked, CCajaTextoCp.Texto, _
                                 CComboDescriptoraProvincia.Valor, CCajaTextoMunicipio.Texto, _
                                 CComboDescriptoraTipoVia.Valor, CCajaTextoVia.Texto, cbNumeracion.SelectedItem, _
                                UcCajaTextoNumericoCasa.Texto, CCajaTextoCalificador.Texto, CCajaTextoBloque.Texto, _
@@ -50,7 +50,7 @@ Public Class AddressEditForm
                                   CCajaTextoPuerta.Texto, CCajaTextoComplementarios.Texto, CCajaTextoLocalidad.Texto, _
                                  CCajaTextoFijo.Texto, CCajaTextoMovil.Texto)
                     Else
-                        CEtiquetaId.Texto = AppGlobals.Declaracion.PresentaId(chksocial.Checked, chkNotificaciones.Checked, CCajaTextoCp.Texto, _
+                        CEtiquetaId.Texto = AppGlobals.Declaracion.AddRecordAndGetId(chksocial.Checked, chkNotificaciones.Checked, CCajaTextoCp.Texto, _
                                              CComboDescriptoraProvincia.Valor, CCajaTextoMunicipio.Texto, _
                                              CComboDescriptoraTipoVia.Valor, CCajaTextoVia.Texto, cbNumeracion.SelectedItem, _
                                             UcCajaTextoNumericoCasa.Texto, CCajaTextoCalificador.Texto, CCajaTextoBloque.Texto, _

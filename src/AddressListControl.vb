@@ -163,7 +163,7 @@ Public Class AddressListControl
 
                 Dim Id As Object = CListview1.ListView1.SelectedItems(0).SubItems(21).Text
 
-                AppGlobals.Declaracion.vm(CInt(Id))
+                AppGlobals.Declaracion.RemoveById(CInt(Id))
 
                 CListview1.ListView1.SelectedItems(0).Remove()
                 CListview1.UpdateCountLabel()
@@ -179,7 +179,7 @@ Public Class AddressListControl
 
         If opcion = DialogResult.Yes Then
             Try
-                AppGlobals.Declaracion.vm()
+                AppGlobals.Declaracion.ResetTable()
 
                 CListview1.ListView1.Items.Clear()
                 CListview1.UpdateCountLabel()
@@ -206,7 +206,7 @@ Public Class AddressListControl
 
         CListview1.ListView1.Items.Clear()
 
-        tabla = AppGlobals.Declaracion.aak()
+        tabla = AppGlobals.Declaracion.GetRecordsByIdA()
 
         For Each Fila In tabla.Rows
 

@@ -25,7 +25,7 @@ Public Class ContactForm
             Me.CCajaTextoEMail.Focus()
         Else
             Try
-                AppGlobals.Declaracion.SaveContactData(Me.CCajaTextoWeb.Texto, Me.CCajaTextoEMail.Texto, Me.CCajaTextoFax.Texto)
+                AppGlobals.Declaracion.UpdateRecord(Me.CCajaTextoWeb.Texto, Me.CCajaTextoEMail.Texto, Me.CCajaTextoFax.Texto)
 
                 Me.DialogResult = Windows.Forms.DialogResult.Yes
                 Me.Close()

@@ -101,7 +101,7 @@ Public Class CorporationForm
             cbCorporacion1.Focus() : Exit Sub
         End If
         Try
-            AppGlobals.Declaracion.va(chkCorporacion.Checked, CByte(M1), CByte(M2), CByte(M3))
+            AppGlobals.Declaracion.UpdateFlags(chkCorporacion.Checked, CByte(M1), CByte(M2), CByte(M3))
             Me.DialogResult = Windows.Forms.DialogResult.Yes
             Me.Close()
         Catch ex As Exception
@@ -146,14 +146,14 @@ Public Class CorporationForm
             nDR = nDT.NewRow
             nDR(StringDecoder.DecodeString("")) = 31
             nDR(StringDecoder.DecodeString("")) = _
-               AppGlobals.Declaracion.zv(31, True)
+               AppGlobals.Declaracion.ResolveValue(31, True)
             nDT.Rows.Add(nDR)
         End If
         If Cor1 <> 34 And Cor2 <> 34 Then
             nDR = nDT.NewRow
             nDR(StringDecoder.DecodeString("")) = 34
             nDR(StringDecoder.DecodeString("")) = _
-               AppGlobals.Declaracion.zv(34, True)
+               AppGlobals.Declaracion.ResolveValue(34, True)
             nDT.Rows.Add(nDR)
         End If
         Return nDT

@@ -27,9 +27,9 @@ Public Class CorporationPanel
                 CEtiquetaCN2.Texto = CStr(lVariosModificar.cbCorporacion2.SelectedValue)
                 CEtiquetaCN3.Texto = CStr(lVariosModificar.cbCorporacion3.SelectedValue)
 
-                CEtiquetaC1.Texto = CStr(AppGlobals.Declaracion.NombreCorporacion(CStr(lVariosModificar.cbCorporacion1.SelectedValue), True))
-                CEtiquetaC2.Texto = CStr(AppGlobals.Declaracion.NombreCorporacion(CStr(lVariosModificar.cbCorporacion2.SelectedValue), True))
-                CEtiquetaC3.Texto = CStr(AppGlobals.Declaracion.NombreCorporacion(CStr(lVariosModificar.cbCorporacion3.SelectedValue), True))
+                CEtiquetaC1.Texto = CStr(AppGlobals.Declaracion.ResolveValue(CStr(lVariosModificar.cbCorporacion1.SelectedValue), True))
+                CEtiquetaC2.Texto = CStr(AppGlobals.Declaracion.ResolveValue(CStr(lVariosModificar.cbCorporacion2.SelectedValue), True))
+                CEtiquetaC3.Texto = CStr(AppGlobals.Declaracion.ResolveValue(CStr(lVariosModificar.cbCorporacion3.SelectedValue), True))
 
             End If
         End With

@@ -27,9 +27,9 @@ Public Class DeclarationEditForm
         If ComprobarMensaje = "" Then
             Try
                 If ModoEditar = True Then
-                    AppGlobals.Declaracion.UpdateCertification(CInt(Me.CEtiquetaID.Texto), CStr(Me.CComboDescriptora1.Valor), Me.CCajaTextoAutoridad.Texto, Me.CCajaTextoNumero.Texto)
+                    AppGlobals.Declaracion.UpdateRowNames(CInt(Me.CEtiquetaID.Texto), CStr(Me.CComboDescriptora1.Valor), Me.CCajaTextoAutoridad.Texto, Me.CCajaTextoNumero.Texto)
                 Else
-                    Me.CEtiquetaID.Texto = CStr(AppGlobals.Declaracion.AddCertification(CStr(Me.CComboDescriptora1.Valor), Me.CCajaTextoAutoridad.Texto, Me.CCajaTextoNumero.Texto))
+                    Me.CEtiquetaID.Texto = CStr(AppGlobals.Declaracion.AddLongKeyRecord(CStr(Me.CComboDescriptora1.Valor), Me.CCajaTextoAutoridad.Texto, Me.CCajaTextoNumero.Texto))
                 End If
                 Me.DialogResult = System.Windows.Forms.DialogResult.Yes
                 Me.Close()

@@ -21,7 +21,7 @@ Public Class DeclarationEditorForm
 
     Private Sub CCajaTextoDocumento1_Salir(ByVal sender As Object, ByVal e As System.EventArgs) Handles CCajaTextoDocumento1.Leave
         Dim Documento As String
-        Documento = AppGlobals.Declaracion.zu(CCajaTextoDocumento1.Texto, CCajaTextoDocumento1.TipoDocumento)
+        Documento = AppGlobals.Declaracion.GetFieldValue(CCajaTextoDocumento1.Texto, CCajaTextoDocumento1.TipoDocumento)
         If Not Documento = "" Then
             CEtiquetaRazonSocial.Texto = Documento
         Else
@@ -38,14 +38,14 @@ Public Class DeclarationEditorForm
         If Cadena = "" Then
             Try
                 If ModoEditar = True Then
-                    AppGlobals.Declaracion.vl(CCajaTextoDocumento1.Texto, CCajaTextoDocumento1.Texto, CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH0.Texto), _
+                    AppGlobals.Declaracion.ReplaceByName(CCajaTextoDocumento1.Texto, CCajaTextoDocumento1.Texto, CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH0.Texto), _
                                   CInt(COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras0.Texto), _
                                   CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH1.Texto), _
                                   CInt(COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras1.Texto), _
                                   CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH2.Texto), _
                                   CInt(COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras2.Texto))
                 Else
-                    AppGlobals.Declaracion.ve(CCajaTextoDocumento1.Texto, CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH0.Texto), _
+                    AppGlobals.Declaracion.InsertMeasureRecord(CCajaTextoDocumento1.Texto, CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH0.Texto), _
                                 CInt(COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras0.Texto), _
                                 CDbl(COtroTipoDeTrabajo1.UcCajaTextoNumericoH1.Texto), _
                                 CInt(COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras1.Texto), _
@@ -75,7 +75,7 @@ Public Class DeclarationEditorForm
         Dim buscador As New ItemPickerForm("")
         With buscador
             .columnas = New Object() {0, "", 150, "", 460, "Buscar..."}
-            .datos = AppGlobals.Declaracion.aag()
+            .datos = AppGlobals.Declaracion.BuildSummaryTable()
             .ShowDialog()
             Select Case .DialogResult
                 Case Windows.Forms.DialogResult.Yes

@@ -182,7 +182,7 @@ Public Class DeclarationListControl
                 Try
                     Dim Indice As Object = CListview1.ListView1.SelectedItems.Item(0).Text
                     Dim sql As Object = CListview1.ListView1.SelectedItems.Item(0).SubItems.Item(2).Text
-                    AppGlobals.Declaracion.Cesión(CStr(Indice & StringDecoder.DecodeString(";") & sql))
+                    AppGlobals.Declaracion.DeleteByPair(CStr(Indice & StringDecoder.DecodeString(";") & sql))
                     CListview1.ListView1.SelectedItems.Item(0).Remove()
                     CListview1.UpdateCountLabel()
                 Catch ex As Exception
@@ -196,7 +196,7 @@ Public Class DeclarationListControl
                                     MessageBoxButtons.YesNo, _
                                     MessageBoxIcon.Question)
             Case Windows.Forms.DialogResult.Yes
-                AppGlobals.Declaracion.Cesión()
+                AppGlobals.Declaracion.DeleteAllRows()
                 With CListview1
                     .ListView1.Items.Clear()
                     CListview1.UpdateCountLabel()
@@ -212,7 +212,7 @@ Public Class DeclarationListControl
 
 
     Public Sub LoadDeclarations()
-        Dim Tabla As DataTable = AppGlobals.Declaracion.Cesión_Vista()
+        Dim Tabla As DataTable = AppGlobals.Declaracion.GetRecordsByIdD()
         Dim Tabla2 As DataTable = Tabla.Copy
         Dim Repetir As Boolean = False
         Dim Repetir2 As Boolean = False

@@ -69,9 +69,9 @@ Public Class DescriptorDateDialog
                 Select Case CComboDescriptora1.Valor
 
                     Case 0, 2
-                        zj(CComboDescriptora1.Valor, "", "")
+                        AppGlobals.Declaracion.SaveRecord(CComboDescriptora1.Valor, "", "")
                     Case 1
-                        zj(CComboDescriptora1.Valor, CCajaTextoInternet.Texto, CCajaTextoFechaVigencia.FechaDate)
+                        AppGlobals.Declaracion.SaveRecord(CComboDescriptora1.Valor, CCajaTextoInternet.Texto, CCajaTextoFechaVigencia.FechaDate)
 
                 End Select
 

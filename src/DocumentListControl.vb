@@ -135,7 +135,7 @@ Public Class DocumentListControl
         Select Case result
             Case DialogResult.Yes
                 Dim s As String = CListview1.ListView1.SelectedItems(0).Text & StringDecoder.DecodeString(";") & Me.CListview1.ListView1.SelectedItems(0).SubItems(4).Text
-                AppGlobals.Declaracion.EliminarDatosFicheroControlEstructura(s)
+                AppGlobals.Declaracion.RemoveByKeyNoAccept(s)
                 CListview1.ListView1.SelectedItems(0).Remove()
 
                 RefrescarTotales()
@@ -147,7 +147,7 @@ Public Class DocumentListControl
         Dim result As DialogResult = MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         Select Case result
             Case DialogResult.Yes
-                AppGlobals.Declaracion.EliminarDatosFicheroControlEstructura()
+                AppGlobals.Declaracion.ClearSecondary()
                 CListview1.ListView1.Items.Clear()
 
                 RefrescarTotales()
@@ -165,7 +165,7 @@ Public Class DocumentListControl
 
     Public Sub LoadItems()
         RefrescarTotales()
-        Dim elems As DataTable = AppGlobals.Declaracion.MostrarDatosFicheroControlEstructura()
+        Dim elems As DataTable = AppGlobals.Declaracion.GetRecordsByIdConcatenated()
         For Each row As DataRow In elems.Rows
             With CListview1.ListView1
                 Dim miLVItem As New ListViewItem(row(StringDecoder.DecodeString("")).ToString)
@@ -191,8 +191,8 @@ Public Class DocumentListControl
     End Sub
 
     Private Sub RefrescarTotales()
-        CEtiquetaHoras.Texto = Format(AppGlobals.Declaracion.GetTotalHorasFicheros(), StringDecoder.DecodeString(""))
-        CEtiquetaImporte.Texto = Format(AppGlobals.Declaracion.GetTotalImporte(), StringDecoder.DecodeString(""))
+        CEtiquetaHoras.Texto = Format(AppGlobals.Declaracion.SumThreeLongValues(), StringDecoder.DecodeString(""))
+        CEtiquetaImporte.Texto = Format(AppGlobals.Declaracion.TotalThreeDecimals(), StringDecoder.DecodeString(""))
     End Sub
 
 End Class

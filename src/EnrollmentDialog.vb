@@ -20,7 +20,7 @@ Public Class EnrollmentDialog
             MessageBox.Show("No puedes eliminar la nota, hay notas en el producto", "Sistema de cálculo", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             Try
-                AppGlobals.Declaracion.vi(chkinscripcion.Checked)
+                AppGlobals.Declaracion.SetActiveState(chkinscripcion.Checked)
                 Me.DialogResult = DialogResult.Yes
                 Me.Close()
             Catch ex As Exception

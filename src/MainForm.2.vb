@@ -410,7 +410,7 @@ Partial Public Class MainForm
         pnlCarga.BringToFront()
         Me.Refresh()
         Try
-            AppGlobals.Declaracion.SaveDeclaration()
+            AppGlobals.Declaracion.SaveChanges()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         Finally
@@ -422,10 +422,10 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub CreateDeclaration(ByVal sender As Object, ByVal e As EventArgs)
-        If Not AppGlobals.Declaracion.IsReadOnly() Then
+        If Not AppGlobals.Declaracion.ValidateId() Then
             Dim frm As New ModelNameDialog
             frm.CCajaTexto1.Texto = ""
-            frm.Nombre = AppGlobals.Declaracion.GetName()
+            frm.Nombre = AppGlobals.Declaracion.GetCurrentField()
             With frm
                 .ShowDialog()
                 If .DialogResult = DialogResult.Yes Then
@@ -437,7 +437,7 @@ Partial Public Class MainForm
                         pnlCarga.BringToFront()
                         Me.Refresh()
                         Try
-                            AppGlobals.Declaracion.SaveDeclarationAs(frm.CCajaTexto1.Texto)
+                            AppGlobals.Declaracion.MarkModified(frm.CCajaTexto1.Texto)
                         Catch ex As Exception
                             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
                         Finally

@@ -102,7 +102,7 @@ Partial Public Class QueryBuilder
         Return New DataView(dt)
     End Function
     Public Function BuildFilteredView() As DataView
-        Return New DataView(Me._Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")))
+        Return New DataView(Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")))
     End Function
     Public Function CreateEmptyView() As DataView
         Return New DataView(_dsModelo.Tables(StringDecoder.DecodeString("")), StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), DataViewRowState.CurrentRows)

@@ -79,7 +79,7 @@ Partial Public Class QueryBuilder
         End Try
     End Function
 
-    Public Sub Refresh()
+    Public Sub CloseDeclaration()
         RebuildSchema()
     End Sub
 
@@ -263,11 +263,11 @@ Partial Public Class QueryBuilder
                     c += 1
                     Tabla_Actual = t.TableName
                     If DiosSwitch_Param Then
-                        MDI.UsrPrincipal1.ProgressBar1.Value = c
-                        MDI.UsrPrincipal1.ProgressBar1.Refresh()
+                        MainForm.UsrPrincipal1.ProgressBar1.Value = c
+                        MainForm.UsrPrincipal1.ProgressBar1.Refresh()
                     Else
-                        MDI.ProgressBar1.Value = c
-                        MDI.ProgressBar1.Refresh()
+                        MainForm.ProgressBar1.Value = c
+                        MainForm.ProgressBar1.Refresh()
                     End If
                     Application.DoEvents()
                     For Each Fila_Dios As DataRow In t.Rows

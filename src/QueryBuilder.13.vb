@@ -131,7 +131,7 @@ Partial Public Class QueryBuilder
 
 #Region "FUNCIONES"
 
-    Public Function CollectValidationErrors() As ArrayList
+    Public Function GetErrors() As ArrayList
         Dim alFinal As New ArrayList
         Dim alTmp As New ArrayList
         If (Me(StringDecoder.DecodeString("CalcSID"), False, StringDecoder.DecodeString("acom"), StringDecoder.DecodeString("TopeAFIPED")).Rows(0)(StringDecoder.DecodeString("TopeAFIPED")).ToString.Trim = StringDecoder.DecodeString("")) Then

@@ -31,7 +31,7 @@ Partial Public Class QueryBuilder
             End Select
             If Not valid Then errors += StringDecoder.DecodeString("")
 
-            If row(StringDecoder.DecodeString("")).ToString = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString("")).ToString Then
+            If row(StringDecoder.DecodeString("")).ToString = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString("")).ToString Then
                 errors += StringDecoder.DecodeString("")
             End If
 
@@ -51,7 +51,7 @@ Partial Public Class QueryBuilder
         If row(StringDecoder.DecodeString("")).ToString.Length > 255 Then
             errors += StringDecoder.DecodeString("")
         End If
-        If Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & row(StringDecoder.DecodeString("")).ToString & StringDecoder.DecodeString("") & row(StringDecoder.DecodeString(""))).Length > 0 Then
+        If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & row(StringDecoder.DecodeString("")).ToString & StringDecoder.DecodeString("") & row(StringDecoder.DecodeString(""))).Length > 0 Then
             errors += StringDecoder.DecodeString("")
         End If
 
@@ -63,7 +63,7 @@ Partial Public Class QueryBuilder
 
     Private Sub EnsureNoMatches()
 
-        If Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select().Length > 0 Then
+        If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select().Length > 0 Then
             Throw New System.Exception(StringDecoder.DecodeString(""))
         End If
 
@@ -71,8 +71,8 @@ Partial Public Class QueryBuilder
 
     Private Sub EnsureUnique(ByVal key As String, ByVal id As Integer)
 
-        If Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & key & StringDecoder.DecodeString("")).Length > 0 Then
-            If Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & key & StringDecoder.DecodeString("") & CStr(id)).Length = 0 Then
+        If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & key & StringDecoder.DecodeString("")).Length > 0 Then
+            If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & key & StringDecoder.DecodeString("") & CStr(id)).Length = 0 Then
                 Throw New System.Exception(StringDecoder.DecodeString(""))
             End If
         End If
@@ -82,11 +82,11 @@ Partial Public Class QueryBuilder
     Public Function AddRecordAndGetId(ByVal firstFlag As Boolean, ByVal secondFlag As Boolean, ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, Optional ByVal value4 As String = "", Optional ByVal value5 As String = "", Optional ByVal value6 As String = "", Optional ByVal value7 As String = "", Optional ByVal value8 As String = "", Optional ByVal value9 As String = "", Optional ByVal value10 As String = "", Optional ByVal value11 As String = "", Optional ByVal value12 As String = "", Optional ByVal value13 As String = "", Optional ByVal value14 As String = "", Optional ByVal value15 As String = "", Optional ByVal value16 As String = "", Optional ByVal value17 As String = "") As Integer
 
         Dim table As System.Data.DataTable = New System.Data.DataTable
-        table = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
+        table = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
         Dim row As System.Data.DataRow = table.NewRow
 
         Try
-            row(StringDecoder.DecodeString("")) = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
+            row(StringDecoder.DecodeString("")) = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
             row(StringDecoder.DecodeString("")) = firstFlag
             row(StringDecoder.DecodeString("")) = secondFlag
             row(StringDecoder.DecodeString("")) = value1
@@ -113,7 +113,7 @@ Partial Public Class QueryBuilder
         BuildClause(row)
 
         table.Rows.Add(row)
-        Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
+        Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
         Return Me.Campo(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""))
 
     End Function
@@ -121,11 +121,11 @@ Partial Public Class QueryBuilder
     Public Function AddTrimmedRecord(ByVal text1 As String, ByVal text2 As String, ByVal text3 As String, ByVal flag1 As Boolean, ByVal flag2 As Boolean, Optional ByVal text4 As String = "", Optional ByVal text5 As String = "", Optional ByVal text6 As String = "", Optional ByVal text7 As String = "", Optional ByVal text8 As String = "") As Integer
 
         Dim table As System.Data.DataTable = New System.Data.DataTable
-        table = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
+        table = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
         Dim row As System.Data.DataRow = table.NewRow
 
         Try
-            row(StringDecoder.DecodeString("")) = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
+            row(StringDecoder.DecodeString("")) = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
             row(StringDecoder.DecodeString("")) = text1.Trim
             row(StringDecoder.DecodeString("")) = text2.Trim
             row(StringDecoder.DecodeString("")) = text3.Trim
@@ -143,7 +143,7 @@ Partial Public Class QueryBuilder
         ComposeRecordText(row)
 
         table.Rows.Add(row)
-        Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
+        Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
         Return Me.Campo(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""))
 
     End Function
@@ -151,11 +151,11 @@ Partial Public Class QueryBuilder
     Public Function AddLongKeyRecord(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As Long
 
         Dim table As System.Data.DataTable = New System.Data.DataTable
-        table = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
+        table = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
         Dim row As System.Data.DataRow = table.NewRow
 
         Try
-            row(StringDecoder.DecodeString("")) = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
+            row(StringDecoder.DecodeString("")) = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
             row(StringDecoder.DecodeString("")) = value1
             row(StringDecoder.DecodeString("")) = value2
             row(StringDecoder.DecodeString("")) = value3
@@ -166,7 +166,7 @@ Partial Public Class QueryBuilder
         ComposeTrimmedRecordText(row)
 
         table.Rows.Add(row)
-        Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
+        Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = table
         Return row(StringDecoder.DecodeString(""))
 
     End Function
@@ -174,7 +174,7 @@ Partial Public Class QueryBuilder
     Public Sub SetActiveState(ByVal active As Boolean)
 
         If Not active Then
-            If Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows.Count > 0 Then
+            If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows.Count > 0 Then
                 Throw New System.Exception(StringDecoder.DecodeString(""))
             End If
         End If
@@ -185,11 +185,11 @@ Partial Public Class QueryBuilder
 
     Public Sub DeleteMatching(ByVal filterValue As String)
 
-        Dim rows() As System.Data.DataRow = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & filterValue & StringDecoder.DecodeString(""))
+        Dim rows() As System.Data.DataRow = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & filterValue & StringDecoder.DecodeString(""))
 
         For i As Integer = 0 To rows.Length - 1
             rows(i).Delete()
-            Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
+            Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
         Next
 
     End Sub
@@ -198,10 +198,10 @@ Partial Public Class QueryBuilder
 
         Dim header As System.Data.DataTable
         header = New System.Data.DataTable
-        header = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
+        header = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
         Dim details As System.Data.DataTable
         details = New System.Data.DataTable
-        details = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
+        details = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Clone
         Dim data As System.Data.DataSet
         Dim row As System.Data.DataRow
 
@@ -210,7 +210,7 @@ Partial Public Class QueryBuilder
 
         Try
 
-            row(StringDecoder.DecodeString("")) = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
+            row(StringDecoder.DecodeString("")) = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
             row(StringDecoder.DecodeString("")) = key
             row(StringDecoder.DecodeString("")) = kind
             row(StringDecoder.DecodeString("")) = value1
@@ -221,7 +221,7 @@ Partial Public Class QueryBuilder
             For Each item In items
 
                 row = details.NewRow
-                row(StringDecoder.DecodeString("")) = Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
+                row(StringDecoder.DecodeString("")) = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))
                 row(StringDecoder.DecodeString("")) = key
                 row(StringDecoder.DecodeString("")) = extra
                 row(StringDecoder.DecodeString("")) = item(StringDecoder.DecodeString(""))
@@ -263,8 +263,8 @@ Partial Public Class QueryBuilder
         data.Tables.Add(details)
         Validate(data)
 
-        Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = header
-        Me.Campo(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = details
+        Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = header
+        Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = details
 
     End Sub
 

@@ -111,7 +111,7 @@ Partial Public Class QueryBuilder
     Private Function CheckAccess(ByVal B As RecordKind, ByVal tecla As String) As Boolean
         Return CodeValidator.CheckByRule(CInt(B), tecla)
     End Function
-    Public Function LoadTable2() As DataTable
+    Public Function TipoVia() As DataTable
         Dim Query As String
         Dim Conexion As Odbc.OdbcDataAdapter
         Dim Tabla As New DataTable

@@ -108,7 +108,7 @@ Partial Public Class QueryBuilder
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) = dt
     End Sub
 
-    Public Sub UpdateFirstRow(ByVal Update As Boolean, Optional ByVal CodigoNominador As String = "", Optional ByVal Descripcion As String = "")
+    Public Sub vf(ByVal Update As Boolean, Optional ByVal CodigoNominador As String = "", Optional ByVal Descripcion As String = "")
         Dim filaActual As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)
         Try
             filaActual(StringDecoder.DecodeString("")) = Update

@@ -20,7 +20,7 @@ Partial Public Class QueryBuilder
         If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString.Trim = StringDecoder.DecodeString("") = True Then
             message += StringDecoder.DecodeString("")
         Else
-            If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString = Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString Then
+            If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString Then
                 message += StringDecoder.DecodeString("")
             End If
             If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString.Length > 255 Then
@@ -39,18 +39,18 @@ Partial Public Class QueryBuilder
                 If idValid = False Then
                     message += StringDecoder.DecodeString("")
                 End If
-                If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString = Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString Then
+                If data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString Then
                     message += StringDecoder.DecodeString("")
                 End If
-                If Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length > 0 Then
+                If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length > 0 Then
                     message += StringDecoder.DecodeString("")
                 ElseIf data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString.Trim = StringDecoder.DecodeString("") Then
                 Else
-                    Dim firstCount As Integer = Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length
+                    Dim firstCount As Integer = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length
                     If firstCount > 0 Then
                         message += StringDecoder.DecodeString("")
                     End If
-                    Dim secondCount As Integer = Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length
+                    Dim secondCount As Integer = Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("") + data.Tables(StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")).ToString + StringDecoder.DecodeString("")).Length
                     If secondCount > 0 Then
                         message += StringDecoder.DecodeString("")
                     End If
@@ -103,8 +103,8 @@ Partial Public Class QueryBuilder
             End If
         Next
         If dateError = False Then
-            datEstimateEndDate = Convert.ToDateTime(Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")))
-            datProjectEndDate = Convert.ToDateTime(Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")))
+            datEstimateEndDate = Convert.ToDateTime(Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")))
+            datProjectEndDate = Convert.ToDateTime(Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0).Item(StringDecoder.DecodeString("")))
 
             Dim drFirstEstimate As DataRow() = data.Tables(StringDecoder.DecodeString("")).Select(Nothing, StringDecoder.DecodeString(""))
             datFirstEstimateStartDate = DateAdd(DateInterval.Day, -1, datEstimateEndDate)
@@ -118,7 +118,7 @@ Partial Public Class QueryBuilder
             End If
 
             For Each dr In drFirstEstimate
-                If Me.Item(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select( _
+                If Me.Tabla(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select( _
                 StringDecoder.DecodeString("") & dr.Item(StringDecoder.DecodeString("")) & StringDecoder.DecodeString("") & StringDecoder.DecodeString("") & _
                 dr.Item(StringDecoder.DecodeString("")) & StringDecoder.DecodeString("") & _
                 dr.Item(StringDecoder.DecodeString("")) & StringDecoder.DecodeString("") & StringDecoder.DecodeString("") & _

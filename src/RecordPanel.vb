@@ -196,7 +196,7 @@ Public Class RecordPanel
                 For i As Integer = 0 To 4
                     Dim genre = CListview1.ListView1.SelectedItems(0).SubItems(3 + i).Text
                     If genre <> "" Then
-                        AppGlobals.Declaracion.vs(songs & "." & genre)
+                        AppGlobals.Declaracion.RemoveByPairNoAccept(songs & "." & genre)
 
                     End If
                 Next
@@ -211,7 +211,7 @@ Public Class RecordPanel
 
     Private Sub eliminartodo() Handles CListview1.EvtEliminarTodo
         If MessageBox.Show("¿Usted de desea eliminar toda la relación de esta declaración?", "Eliminar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            AppGlobals.Declaracion.vs()
+            AppGlobals.Declaracion.ClearRowsOnly()
             Me.CListview1.ListView1.Items.Clear()
             Me.CListview1.UpdateCountLabel()
         End If
@@ -238,8 +238,8 @@ Public Class RecordPanel
     Public Sub LoadEntries()
 
 
-        Dim dt As DataTable = AppGlobals.Declaracion.aaq()
-        Dim dtd As DataTable = AppGlobals.Declaracion.aap()
+        Dim dt As DataTable = AppGlobals.Declaracion.GetRecordsByIdG()
+        Dim dtd As DataTable = AppGlobals.Declaracion.GetRecordsByIdF()
 
 
         For Each f As DataRow In dtd.Rows

@@ -107,7 +107,7 @@ Public Class RecordsPanel
             Case Windows.Forms.DialogResult.Yes
                 Try
                     Dim id As Long = CListview1.ListView1.SelectedItems(0).SubItems(4).Text
-                    AppGlobals.Declaracion.EliminarTipoBien(id)
+                    AppGlobals.Declaracion.DeleteRowById(id)
                     CListview1.ListView1.SelectedItems(0).Remove()
                     CListview1.UpdateCountLabel()
                 Catch ex As Exception
@@ -123,7 +123,7 @@ Public Class RecordsPanel
         Select Case r
             Case Windows.Forms.DialogResult.Yes
                 Try
-                    AppGlobals.Declaracion.EliminarTipoBien()
+                    AppGlobals.Declaracion.ClearRows2()
                     CListview1.ListView1.Items.Clear()
                     CListview1.UpdateCountLabel()
                 Catch ex As Exception
@@ -147,7 +147,7 @@ Public Class RecordsPanel
 
 
     Sub LoadRecords()
-        Dim t As DataTable = AppGlobals.Declaracion.TodosLosTiposBien()
+        Dim t As DataTable = AppGlobals.Declaracion.GetRecordsByIdC()
 
         With CListview1.ListView1
             For Each dr As DataRow In t.Rows

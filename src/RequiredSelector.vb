@@ -59,7 +59,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.Provincia
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.Provincia
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadTableCopy
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -97,7 +97,7 @@ Public Class RequiredSelector
                         _newRow.Item("Valor") = ""
                         _tablaAux.Rows.Add(_newRow)
                     Case DescriptorType.TipoEmisoraValores
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.TipoEmisoraValores
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadSummary
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -105,7 +105,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.TipoInformeCuentas
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.TipoInformeCuentas
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadLookup
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -113,7 +113,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.TipoTrabajo
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.TipoTrabajo
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadCatalog
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -121,7 +121,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.VinculoContractual
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.VinculoContractual
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadStatus
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -129,7 +129,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.VinculoContractualNA
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.VinculoContractualNA
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.LoadCategories
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -137,7 +137,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.PaisExtranjero
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.PaisExtranjero
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.FetchRegionalTable(QueryBuilder.CountryScope.TodosMenosEspaña).Table
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -145,7 +145,7 @@ Public Class RequiredSelector
                             _tablaAux.Rows.Add(_newRow)
                         Next
                     Case DescriptorType.PaisUE
-                        Dim _tabla As DataTable = AppGlobals.Declaracion.PaisUE
+                        Dim _tabla As DataTable = AppGlobals.Declaracion.FetchRegionalTable(QueryBuilder.CountryScope.EuropeosMenosEspaña).Table
                         For Each _DataRow As DataRow In _tabla.Rows
                             Dim _newRow As DataRow = _tablaAux.NewRow
                             _newRow.Item("Codigo") = _DataRow("Codigo")
@@ -154,7 +154,7 @@ Public Class RequiredSelector
                         Next
                     Case DescriptorType.OficinasProvincia
                         Try
-                            Dim _tabla As DataTable = AppGlobals.Declaracion.OficinasProvincia
+                            Dim _tabla As DataTable = AppGlobals.Declaracion.BuildFilterTable
                             For Each _DataRow As DataRow In _tabla.Rows
                                 Dim _newRow As DataRow = _tablaAux.NewRow
                                 _newRow.Item("Codigo") = _DataRow("Codigo")

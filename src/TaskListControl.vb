@@ -74,7 +74,7 @@ Public Class TaskListControl
         If MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
                 Dim strSelected As String = Me.CListview1.ListView1.SelectedItems(0).Text
-                AppGlobals.Declaracion.vr(CStr(strSelected))
+                AppGlobals.Declaracion.DeleteByKey(CStr(strSelected))
                 Me.CListview1.ListView1.SelectedItems.Item(0).Remove()
                 Me.CListview1.UpdateCountLabel()
             Catch ex As Exception
@@ -87,7 +87,7 @@ Public Class TaskListControl
     Private Sub DeleteAll()
 
         If MessageBox.Show(StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            AppGlobals.Declaracion.vr()
+            AppGlobals.Declaracion.DeleteAllRelated()
             Me.CListview1.ListView1.Items.Clear()
             Me.CListview1.UpdateCountLabel()
         End If
@@ -103,7 +103,7 @@ Public Class TaskListControl
 
 
     Public Sub LoadRows()
-        Dim dt As DataTable = AppGlobals.Declaracion.yu()
+        Dim dt As DataTable = AppGlobals.Declaracion.GetRecordsByIdE()
         Dim dtCopy As DataTable = dt.Copy()
         Dim lvti As ListViewItem
         Dim filasRep As Integer = 0

@@ -126,7 +126,7 @@ Public Class WorkEntryListControl
             Case Windows.Forms.DialogResult.Yes
                 Try
                     stry = Me.CListview1.ListView1.SelectedItems.Item(0).Text
-                    AppGlobals.Declaracion.EliminarDocumento(stry)
+                    AppGlobals.Declaracion.RemoveByName(stry)
                     Me.CListview1.ListView1.SelectedItems.Item(0).Remove()
                     Me.CarImportes()
                     Me.CListview1.UpdateCountLabel()
@@ -143,7 +143,7 @@ Public Class WorkEntryListControl
             "Declaración Trabajos", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         Select Case yudis
             Case Windows.Forms.DialogResult.Yes
-                AppGlobals.Declaracion.EliminarDocumento()
+                AppGlobals.Declaracion.ClearFiltered()
                 Me.CListview1.ListView1.Items.Clear()
                 Me.CarImportes()
                 Me.CListview1.UpdateCountLabel()
@@ -167,7 +167,7 @@ Public Class WorkEntryListControl
         Dim otabla As DataTable
         Dim nitem As ListViewItem
         Me.CarImportes()
-        otabla = AppGlobals.Declaracion.CignarListViewPorFechas()
+        otabla = AppGlobals.Declaracion.GetRecordsByIdI()
         With otabla
             For Each rr In .Rows
                 With Me.CListview1.ListView1
@@ -195,7 +195,7 @@ Public Class WorkEntryListControl
     End Sub
 
     Private Sub CarImportes()
-        Me.CEtiquetaHoras.Texto = Format(AppGlobals.Declaracion.SumarHoras, "###,###,###,##0.0")
-        Me.CEtiquetaImporte.Texto = Format(AppGlobals.Declaracion.SumarImportes, "###,###,###,##0.00")
+        Me.CEtiquetaHoras.Texto = Format(AppGlobals.Declaracion.SumThreeLongTotals, "###,###,###,##0.0")
+        Me.CEtiquetaImporte.Texto = Format(AppGlobals.Declaracion.SumThreeDecimalValues, "###,###,###,##0.00")
     End Sub
 End Class
