@@ -79,7 +79,7 @@ Partial Public Class QueryBuilder
         End Try
     End Function
 
-    Public Sub Refresh()
+    Public Sub CloseDeclaration()
         RebuildSchema()
     End Sub
 
