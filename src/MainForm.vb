@@ -13,6 +13,10 @@ Partial Public Class MainForm
         Me.Text = TITULOMDI
 
         SplitContainer1.Dock = DockStyle.Fill
+        'Las páginas se ajustan al panel antes de mostrarse (Mono no admite controles de tamaño negativo)
+        For Each pagina As Control In SplitContainer1.Panel1.Controls
+            pagina.Dock = DockStyle.Fill
+        Next
         Me.Show()
 
         Dim FCarga As New LoadDialog

@@ -9,7 +9,10 @@ Public Module UiHelpers
         Dim fallo As Exception = Nothing
         Dim hilo As New Thread(Sub()
                                    Try
+                                       Dim errores As New List(Of Exception)
+                                       AddHandler Application.ThreadException, Sub(s, e) errores.Add(e.Exception)
                                        prueba()
+                                       If errores.Count > 0 Then Throw errores(0)
                                    Catch ex As Exception
                                        fallo = ex
                                    Finally
