@@ -315,7 +315,7 @@ Partial Public Class MainForm
         Me.UsrTransparencia1.ResetFields()
     End Sub
 
-    Private Sub LoadDeclarationData(ByVal roac As Object, ByVal documento As Object, ByVal tipoDocumento As Object, ByVal nombreCompleto As Object, ByVal dato5 As Object, ByVal dato6 As Object, ByVal desde As Object, ByVal hasta As Object)
+    Private Sub LoadDeclarationData(ByVal roac As Object, ByVal documento As Object, ByVal tipoDocumento As Object, ByVal nombreCompleto As Object, ByVal dato5 As Object, ByVal dato6 As Object, ByVal desde As Object, ByVal hasta As Object) Handles UsrPrincipal1.EvtCargarDatos
         ClearAllPages()
         With UsrDatos1
             .CEtiquetaROAC.Texto = CStr(roac)
@@ -336,11 +336,20 @@ Partial Public Class MainForm
         lblNombre.Text = CStr(nombreCompleto)
     End Sub
 
-    Private Sub ResetState()
+    Private Sub ResetState() Handles UsrPrincipal1.EvtLimpiar
         AppGlobals.ResetState()
     End Sub
 
-    Private Sub ShowMainData()
+    Private Sub ShowMainData() Handles UsrPrincipal1.EvtMostrarDatos
+        UsrOficinas1.LoadItems()
+        UsrOficinasE1.LoadRecords()
+        UsrInscripcion1.LoadRecords()
+        UsrPersonalAuditor1.LoadDeclarations()
+        UsrPersonalNoAuditor1.LoadRows()
+        UsrRed1.LoadEntries()
+        UsrInformes1.LoadDeclarations()
+        UsrInformesFacturacion1.LoadItems()
+        UsrFacturacionRed1.LoadItems()
         AppGlobals.Pagina = 1
         ShowCurrentPage()
         MenuStrip.Visible = True

@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class QueryBuilder
 
     Public Id As Integer = -4
-    Private _Cadena_Conexion As String = vbNullString & Application.StartupPath & "\Modelos.mdf"
+    Private _Cadena_Conexion As String = "Driver=SQLite3;Database=" & IO.Path.Combine(Application.StartupPath, "Modelos.mdf")
 
     Public Function GetDataView2() As DataView
         Dim NuevoSchema As DataTable = _dsModelo.Tables("").Clone()
