@@ -32,7 +32,7 @@ Public Class DocumentListControl
     End Sub
 
     Private Sub Insertar() Handles CListview1.EvtInsertar
-        Dim total_inserciones As Integer = My.Forms.MDI.UsrInformes1.CListview1.ListView1.Items.Count
+        Dim total_inserciones As Integer = My.Forms.MainForm.UsrInformes1.CListview1.ListView1.Items.Count
         If total_inserciones <= 0 Then
             Dim msg As String = StringDecoder.DecodeString("")
             MessageBox.Show(msg, StringDecoder.DecodeString(""), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -95,7 +95,7 @@ Public Class DocumentListControl
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras1.Texto = .SubItems(9).Text
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoH2.Texto = .SubItems(10).Text
                 frmedit.COtroTipoDeTrabajo1.UcCajaTextoNumericoHoras2.Texto = .SubItems(11).Text
-                frmedit.COtroTipoDeTrabajo1.BuscarDescripcionTipoTrabajo()
+                frmedit.COtroTipoDeTrabajo1.RecalculateTotals()
                 frmedit.CheckBox1.Checked = (.SubItems(12).Text = StringDecoder.DecodeString("Y"))
                 frmedit.btnAceptar.Visible = Not frmedit.CheckBox1.Checked
                 frmedit.COtroTipoDeTrabajo1.Obligatorio = Not frmedit.CheckBox1.Checked
