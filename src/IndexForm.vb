@@ -35,28 +35,32 @@ Public Class IndexForm
 
     Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
         RaiseEvent EvtLimpiar()
-        Dim frmModo As New ExportChoiceForm
-        frmModo.ShowDialog()
-        If AppGlobals.ModoModelo = 0 Then Exit Sub
+        Try
+            Dim frmModo As New ExportChoiceForm
+            frmModo.ShowDialog()
+            If AppGlobals.ModoModelo = 0 Then Exit Sub
 
-        Dim frmNombre As New ModelNameDialog3
-        frmNombre.ShowDialog()
-        If AppGlobals.NombreModelo Is Nothing Then Exit Sub
+            Dim frmNombre As New ModelNameDialog3
+            frmNombre.ShowDialog()
+            If AppGlobals.NombreModelo Is Nothing Then Exit Sub
 
-        Dim frmDatos As New TaxpayerDataDialog
-        If frmDatos.ShowDialog() <> DialogResult.Yes Then Exit Sub
+            Dim frmDatos As New TaxpayerDataDialog
+            If frmDatos.ShowDialog() <> DialogResult.Yes Then Exit Sub
 
-        If AppGlobals.ModoModelo = 2 Then
-            Dim dlgLibro As New OpenFileDialog
-            dlgLibro.Filter = "Libros de Excel (*.xls;*.xlsx)|*.xls;*.xlsx"
-            If dlgLibro.ShowDialog() <> DialogResult.OK Then Exit Sub
-            Dim ModeloExcel As New AuditExcelWriter
-            ModeloExcel.ExportWorkbook(dlgLibro.FileName)
-        End If
+            If AppGlobals.ModoModelo = 2 Then
+                Dim dlgLibro As New OpenFileDialog
+                dlgLibro.Filter = "Libros de Excel (*.xls;*.xlsx)|*.xls;*.xlsx"
+                If dlgLibro.ShowDialog() <> DialogResult.OK Then Exit Sub
+                Dim ModeloExcel As New AuditExcelWriter
+                ModeloExcel.ExportWorkbook(dlgLibro.FileName)
+            End If
 
-        With frmDatos
-            RaiseEvent EvtCargarDatos(.CCajaTextoROACa1.Texto, .CCajaTextoDocumento1.Texto, .CCajaTextoDocumento1.TipoDocumento, .CCajaTextoNombre.Texto & ":" & .CCajaTextoApellidos.Texto, Nothing, Nothing, .CCajaPeriodo1.Desde, .CCajaPeriodo1.Hasta)
-        End With
+            With frmDatos
+                RaiseEvent EvtCargarDatos(.CCajaTextoROACa1.Texto, .CCajaTextoDocumento1.Texto, .CCajaTextoDocumento1.TipoDocumento, .CCajaTextoNombre.Texto & ":" & .CCajaTextoApellidos.Texto, Nothing, Nothing, .CCajaPeriodo1.Desde, .CCajaPeriodo1.Hasta)
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, AppGlobals.TITULOMDI, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub btnAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbrir.Click
