@@ -12,7 +12,7 @@ Module AppGlobals
     Public Const SEDE As String = "https://sede.mineco.gob.es/portal/site/sede/icac"
     Public Const MANUAL As String = "\Ayuda\manual.pdf"
     Public Const RESOLUCION As String = "\Ayuda\Resolucion.pdf"
-    Public Const EXCEL As String = "\Ayuda\excel.pdf"
+    Public Const MANUALEXCEL As String = "\Ayuda\excel.pdf"
     Public Const NOVEDADES As String = "\Ayuda\Novedades.rtf"
     Public Const RESOLUCION20MARZO As String = "\Ayuda\ResolucionICAC30-03-2016.pdf"
     Public Const CONSULTA103 As String = "\Ayuda\ConsultaEIBOICAC103-2.pdf"

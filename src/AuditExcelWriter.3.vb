@@ -12,7 +12,7 @@ Partial Public Class AuditExcelWriter
         Dim intNrRegistro As Integer = 0
 
 
-        Dim dtOficinases As DataRow() = AppGlobals.Declaracion.GetOficinasEspanolas().Table.Select("")
+        Dim dtOficinases As DataRow() = AppGlobals.Declaracion.CreateEmptyView().Table.Select("")
         Dim intOficinasesCount As Integer = dtOficinases.Length
 
         If intOficinasesCount <= 0 Then
@@ -22,7 +22,7 @@ Partial Public Class AuditExcelWriter
 
             For Each drOficinases As DataRow In dtOficinases
 
-                Dim strTipoVia As String = AppGlobals.Declaracion.GetTipoVia(drOficinases("").ToString()).ToString()
+                Dim strTipoVia As String = AppGlobals.Declaracion.QueryScalar(drOficinases("").ToString()).ToString()
 
                 xls.Range(_cOficinaespTipoVia & _intOficinaespTipoVia).Value = strTipoVia
 
@@ -48,7 +48,7 @@ Partial Public Class AuditExcelWriter
 
                 xls.Range(_cOficinaespLocalidad & _intOficinaespLocalidad).Value = drOficinases("").ToString()
 
-                Dim strCodProvincia As String = AppGlobals.Declaracion.GetCodigoProvincia(drOficinases("").ToString())
+                Dim strCodProvincia As String = AppGlobals.Declaracion.QueryScalarFiltered(drOficinases("").ToString())
 
                 xls.Range(_cOficinaespProvincia & _intOficinaespProvincia).Value = strCodProvincia
 
@@ -109,7 +109,7 @@ Partial Public Class AuditExcelWriter
     'Dirección
 
     Private Sub FillExternalOfficeSheet(ByRef xls As Excel.Worksheet)
-        Dim dtOficinasEXT As DataView = AppGlobals.Declaracion.GetOficinasExtranjeras()
+        Dim dtOficinasEXT As DataView = AppGlobals.Declaracion.CreatePrimaryView()
 
         If dtOficinasEXT.Count <= 0 Then
             xls.Delete()
@@ -182,7 +182,7 @@ Partial Public Class AuditExcelWriter
     'Datos
 
     Private Sub FillForeignRegistrationsSheet(ByRef xls As Excel.Worksheet)
-        Dim dtIscripcionesMercantilesotrosPaises As DataView = AppGlobals.Declaracion.GetInscripcionesOtrosPaises()
+        Dim dtIscripcionesMercantilesotrosPaises As DataView = AppGlobals.Declaracion.CreateSecondaryView()
 
         If dtIscripcionesMercantilesotrosPaises.Count <= 0 Then
             xls.Delete()

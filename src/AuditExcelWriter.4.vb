@@ -6,7 +6,7 @@ Partial Public Class AuditExcelWriter
 #Region "Variables Globales Personal Auditor"
 #End Region
     Private Sub WriteAuditorPersonnel(ByRef aHojaNew As Excel.Worksheet)
-        Dim P_Personal_Auditor As DataView = AppGlobals.Declaracion.Personal_Auditor()
+        Dim P_Personal_Auditor As DataView = AppGlobals.Declaracion.CreateCopiedView()
         If Not P_Personal_Auditor.Count _
                > 0 Then
             aHojaNew.Delete()
@@ -45,7 +45,7 @@ Partial Public Class AuditExcelWriter
 #Region "Variables Globales Personal No Auditor"
 #End Region
     Private Sub WriteNonAuditorPersonnel(ByRef aHojaNew As Excel.Worksheet)
-        Dim dvPersonalNoAuditor As DataView = AppGlobals.Declaracion.Personal_NoAuditor()
+        Dim dvPersonalNoAuditor As DataView = AppGlobals.Declaracion.CreateCopiedSortedView()
         If Not dvPersonalNoAuditor.Count > 0 Then
             aHojaNew.Delete()
             Exit Sub
@@ -99,7 +99,7 @@ Partial Public Class AuditExcelWriter
                 escribirDesglose = True
         End Select
         If escribirDesglose Then
-            Dim DV_Red_Sociedad As DataView = AppGlobals.Declaracion.Red_Sociedad()
+            Dim DV_Red_Sociedad As DataView = AppGlobals.Declaracion.CreateFilteredView()
             If DV_Red_Sociedad.Count > 0 Then
                 Dim iRowRS As Integer = -1
                 Dim Matriz_Red_Sociedad(DV_Red_Sociedad.Count * 3, 8) As Object
@@ -130,14 +130,14 @@ Partial Public Class AuditExcelWriter
     End Sub
 #Region "Red Internacional"
     Private Sub WriteDetailRows(ByRef aHojaNew As Excel.Worksheet)
-        Dim dvRedInt As DataView = AppGlobals.Declaracion.Red_Internacional()
+        Dim dvRedInt As DataView = AppGlobals.Declaracion.CreateGroupedView()
         If Not dvRedInt.Count > 0 Then
             aHojaNew.Delete()
             Exit Sub
         End If
         Dim Matriz_RI(dvRedInt.Count * 4, 14) As Object
         aHojaNew.Range(Constantes.ConstantesExcel.RedInternacionalNumeroNombre, Constantes.ConstantesExcel.RedInternacionalTipoPerdida).Copy()
-        aHojaNew.Range(Constantes.ConstantesExcel.RedInternacionalNumeroDelCliente & CStr(Constantes.ExcelRangos.UnFilaMas), Constantes.ConstantesExcel.Letras.TipoPerdidaRInternacional & CStr(22 + (dvRedInt.Count - 1) * 4)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
+        aHojaNew.Range(Constantes.ConstantesExcel.Letras.NumeroDelClienteRInternacional & CStr(Constantes.ExcelRangos.UnFilaMas), Constantes.ConstantesExcel.Letras.TipoPerdidaRInternacional & CStr(22 + (dvRedInt.Count - 1) * 4)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
         Dim iRowRI As Integer = -1
         For Each dreRI As DataRowView In dvRedInt
             iRowRI = iRowRI + 1

@@ -4,7 +4,7 @@ Imports cAux
 Partial Public Class AuditExcelWriter
 
     Private Sub WriteDeclarationSheet(ByRef wsHoja As Microsoft.Office.Interop.Excel.Worksheet)
-        Dim DT As DataView = AppGlobals.Declaracion.DataViewGrupoCoauditorias()
+        Dim DT As DataView = AppGlobals.Declaracion.CreateColumnSubsetView()
         If DT.Count - 1 < 0 Then
             wsHoja.Delete()
         Else
@@ -48,7 +48,7 @@ Partial Public Class AuditExcelWriter
     Private Sub WriteFactEntitySheet(ByRef wsHoja As Microsoft.Office.Interop.Excel.Worksheet)
         Dim aCells As Object(,)
         Dim iCorrelativo As Integer = -1
-        Dim DT As DataView = AppGlobals.Declaracion.DataViewGrupoFacturacion()
+        Dim DT As DataView = AppGlobals.Declaracion.CreateOrderedView()
         If DT.Count - 1 < 0 Then
             wsHoja.Delete()
         Else

@@ -15,7 +15,7 @@ Partial Public Class AuditExcelWriter
     ''' <remarks></remarks>
     Private Sub WriteCompanyAuditSheet(ByRef hojaTrabajoFact As Microsoft.Office.Interop.Excel.Worksheet)
 
-        Dim dvTrabajosRedesAuditoras As DataView = AppGlobals.Declaracion.CargarDataSetFacturacionTrabajosRedesAuditora
+        Dim dvTrabajosRedesAuditoras As DataView = AppGlobals.Declaracion.CreateRowCopyView()
         If dvTrabajosRedesAuditoras.Count <= 0 Then
             hojaTrabajoFact.Delete()
             Return
@@ -106,7 +106,7 @@ Partial Public Class AuditExcelWriter
     ''' <remarks></remarks>
     Private Sub WriteAuditedNetworkSheet(ByRef hojaTrabajoFact As Microsoft.Office.Interop.Excel.Worksheet)
 
-        Dim dvFacturacionRedesAuditoras As DataView = AppGlobals.Declaracion.CargarFacturacionRedesAuditora()
+        Dim dvFacturacionRedesAuditoras As DataView = AppGlobals.Declaracion.GetDataView2()
 
         If dvFacturacionRedesAuditoras.Count <= 0 Then
             hojaTrabajoFact.Delete()

@@ -267,7 +267,7 @@ Partial Public Class AuditExcelWriter
             _hojaExcel = CType(_libroExcel.Sheets(StringDecoder.DecodeString("")), clibreriaexcel.Worksheet)
 
             'Obtiene los datos a procesar
-            datosModelo = AppGlobals.Declaracion.xj()
+            datosModelo = AppGlobals.Declaracion.BuildFilteredView()
 
             RaiseEvent EvtProgreso(StringDecoder.DecodeString(""), 0, 14)
 
