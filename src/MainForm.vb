@@ -13,6 +13,10 @@ Partial Public Class MainForm
         Me.Text = TITULOMDI
 
         SplitContainer1.Dock = DockStyle.Fill
+        'Las páginas se ajustan al panel antes de mostrarse (Mono no admite controles de tamaño negativo)
+        For Each pagina As Control In SplitContainer1.Panel1.Controls
+            pagina.Dock = DockStyle.Fill
+        Next
         Me.Show()
 
         Dim FCarga As New LoadDialog
@@ -62,7 +66,7 @@ Partial Public Class MainForm
         End Select
     End Sub
 
-    Private Sub OpenSelectedPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenSelectedPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeView1.AfterSelect
         If TreeView1.SelectedNode.Tag Is Nothing Then
             Exit Sub
         End If
@@ -71,7 +75,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ToggleTreeView(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ToggleTreeView(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDirectorio.LinkClicked
         Static _initialized As Boolean = False
         TreeView1.Visible = _initialized
         If _initialized Then
@@ -86,12 +90,12 @@ Partial Public Class MainForm
         _initialized = (_initialized = False)
     End Sub
 
-    Private Sub NextPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NextPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSiguiente.Click
         AppGlobals.Pagina += 1
         ShowCurrentPage()
     End Sub
 
-    Private Sub PreviousPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PreviousPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
         AppGlobals.Pagina -= 1
         ShowCurrentPage()
     End Sub

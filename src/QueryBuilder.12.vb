@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class QueryBuilder
 
     Public Id As Integer = -4
-    Private _Cadena_Conexion As String = vbNullString & Application.StartupPath & "\Modelos.mdf"
+    Private _Cadena_Conexion As String = "Driver=SQLite3;Database=" & IO.Path.Combine(Application.StartupPath, "Modelos.mdf")
 
     Public Function GetDataView2() As DataView
         Dim NuevoSchema As DataTable = _dsModelo.Tables("").Clone()
@@ -79,7 +79,7 @@ Partial Public Class QueryBuilder
         End Try
     End Function
 
-    Public Sub Refresh()
+    Public Sub CloseDeclaration()
         RebuildSchema()
     End Sub
 
