@@ -41,6 +41,11 @@ Public Class PagesTests
         Return f
     End Function
 
+    Private Shared Sub Done(ByVal h As Form)
+        If cur IsNot Nothing Then cur.Stop()
+        h.Close()
+    End Sub
+
     Private Shared Sub Press(ByVal f As Form, ByVal name As String)
         CType(f.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f), Button).PerformClick()
     End Sub
@@ -80,7 +85,7 @@ Public Class PagesTests
             Click(lst.lnkEliminarTodo)
             Assert.Equal(1, lst.ListView1.Items.Count)
         Finally
-            h.Close()
+            Done(h)
         End Try
         Return log
     End Function
@@ -127,7 +132,7 @@ Public Class PagesTests
                           End Sub, Answer, Cancel)
             Click(p.lnkModificar)
         Finally
-            h.Close()
+            Done(h)
         End Try
         Dim all As String = String.Join(" | ", log)
         ' (the text box upper-cases; the page's "NA" validity date is refused by the date box when the dialog closes)
