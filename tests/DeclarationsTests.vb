@@ -67,8 +67,6 @@ Public Class DeclarationsTests
 
     <Fact>
     Public Sub Nuevo_RecorreExportChoiceYModelNameHastaTaxpayerData()
-        ' Bajo el ejecutor de pruebas, Application.StartupPath es la carpeta del ejecutor: allí va el texto legal.
-        My.Computer.FileSystem.CopyDirectory(Path.Combine(Path.GetDirectoryName(GetType(DeclarationsTests).Assembly.Location), "Datos"), Path.Combine(Application.StartupPath, "Datos"), True)
         RunOnUi(Sub()
                     Dim vistos = Dialogos(Sub(f)
                                               If TypeOf f Is ExportChoiceForm Then

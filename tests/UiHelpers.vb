@@ -54,7 +54,17 @@ Public Module UiHelpers
     ' Arranca el formulario principal como lo hace My.Application.OnCreateMainForm.
     Public Function StartMainForm() As MainForm
         Dim principal As MainForm = Global.App.Controls.My.MyProject.Forms.MainForm
+        ' El esquema se lee con nombres ocultos: la portada muestra InstallErrorForm, que se oculta (cerrarlo termina
+        ' el programa), y el aviso de la lista vacía, que se cierra
+        Dim reloj As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
+                                       If TypeOf f Is InstallErrorForm Then f.Hide() Else If f.GetType().Name = "MessageBoxForm" Then f.Close()
+                                   Next
+                               End Sub
+        reloj.Start()
         principal.Show()
+        reloj.Stop()
         Application.DoEvents()
         Return principal
     End Function
