@@ -47,6 +47,109 @@ Public Class MainFormTests
                 End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Guardar_BarraYMenu_TerminanEnElAvisoDelProgramaYReactivanLaVentana()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    Dim avisos = Responder(DialogResult.OK)
+                    principal.SaveToolStripButton.PerformClick()
+                    principal.GuardarToolStripMenuItem.PerformClick()
+                    ' El guardado escribe en tablas de nombre oculto: el propio programa muestra el error
+                    Assert.Equal(2, avisos.Count)
+                    Assert.All(avisos, Sub(t) Assert.StartsWith("Error al insertar la fila", t))
+                    Assert.False(principal.pnlCarga.Visible)
+                    Assert.True(principal.MenuStrip.Enabled And principal.ToolStrip.Enabled)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GuardarComo_SinModeloCargado_AvisaYNoPideNombre()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    Dim avisos = Responder(DialogResult.OK)
+                    principal.GuardarComoOtroModeloToolStripMenuItem.PerformClick()
+                    principal.ToolStripButton1.PerformClick()
+                    Assert.Equal({"El modelo no está cargado.", "El modelo no está cargado."}, avisos)
+                    Assert.Empty(Application.OpenForms.OfType(Of ModelNameDialog2)())
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NombreDelModelo_AceptaUnNombreValidoYRechazaElVacio()
+        RunOnUi(Sub()
+                    Dim avisos = Responder(DialogResult.OK)
+                    Dim dialogo As New ModelNameDialog2 With {.Nombre = "Anterior"}
+                    dialogo.Show()
+                    dialogo.btnAceptar.PerformClick()
+                    Assert.Single(avisos)
+                    Assert.True(dialogo.Visible)
+                    dialogo.CCajaTexto1.Texto = "Nuevo modelo"
+                    dialogo.btnAceptar.PerformClick()
+                    Assert.Equal(DialogResult.Yes, dialogo.DialogResult)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cerrar_PreguntaYCancelarDejaLaPagina()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    principal.TreeView1.SelectedNode = BuscarNodo(principal.TreeView1.Nodes, 3)
+                    Dim preguntas = Responder(DialogResult.Cancel)
+                    principal.CerrarToolStripMenuItem.PerformClick()
+                    ' Con No, el cierre relee el esquema (nombres ocultos) y se queda en su Catch
+                    Assert.Single(preguntas)
+                    Assert.True(principal.UsrOficinasE1.Visible)
+                    Assert.Equal(3, AppGlobals.Pagina)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ListaDeErrores_ElBotonCerrarLaCierra()
+        RunOnUi(Sub()
+                    Dim vistos = OnDialog(Of ErrorListForm)(Sub(f) f.btnCancelar.PerformClick())
+                    Dim lista As New ErrorListForm With {.ListaErrores = New ArrayList From {"""APARTADO", "Falta un dato"}}
+                    Assert.Equal(DialogResult.Cancel, lista.ShowDialog())
+                    Assert.Single(vistos)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Ayuda_ElManualQueNoEstaMuestraSuRuta()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    Dim avisos = Responder(DialogResult.OK)
+                    principal.ManualDeLaAplicaciónToolStripMenuItem.PerformClick()
+                    principal.HelpToolStripButton.PerformClick()
+                    Assert.Equal(2, avisos.Count)
+                    Assert.All(avisos, Sub(t) Assert.Contains(Application.StartupPath, t))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Salir_PreguntaYCierraLaVentana()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    Dim preguntas = Responder(DialogResult.No)
+                    principal.SalirToolStripMenuItem.PerformClick()
+                    Assert.True(principal.Visible)
+                    preguntas = Responder(DialogResult.Yes)
+                    principal.SalirToolStripMenuItem.PerformClick()
+                    Assert.Single(preguntas)
+                    Assert.False(principal.Visible)
+                End Sub)
+    End Sub
+
+    ' Contesta el siguiente MessageBox con el resultado dado y devuelve el texto de cada uno contestado.
+    Private Shared Function Responder(ByVal resultado As DialogResult) As List(Of String)
+        Dim textos As New List(Of String)
+        OnDialog(Of Form)(Sub(f)
+                                           If f.GetType().Name <> "MessageBoxForm" Then Return
+                                           textos.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                           f.DialogResult = resultado
+                                       End Sub, True)
+        Return textos
+    End Function
+
     Private Shared Function BuscarNodo(ByVal nodos As TreeNodeCollection, ByVal pagina As Integer) As TreeNode
         For Each n As TreeNode In nodos
             If n.Tag IsNot Nothing AndAlso CInt(n.Tag) = pagina Then Return n

@@ -27,15 +27,19 @@ Public Module UiHelpers
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 
-    ' Cuando se abra un formulario modal del tipo T (o cualquiera si T es Form), le aplica la acción una vez.
-    ' Devuelve la lista de formularios tratados, para comprobar que el diálogo se abrió.
-    Public Function OnDialog(Of T As Form)(ByVal accion As Action(Of T)) As List(Of T)
+    ' Cuando se abra un formulario modal del tipo T (o cualquiera si T es Form), le aplica la acción una vez
+    ' (o a cada uno, con siempre); deja de atender los anteriores. Devuelve la lista de formularios tratados, para comprobar que el diálogo se abrió.
+    <ThreadStatic> Private ultimo As System.Windows.Forms.Timer
+
+    Public Function OnDialog(Of T As Form)(ByVal accion As Action(Of T), Optional ByVal siempre As Boolean = False) As List(Of T)
         Dim vistos As New List(Of T)
         Dim reloj As New System.Windows.Forms.Timer With {.Interval = 100}
+        If ultimo IsNot Nothing Then ultimo.Stop()
+        ultimo = reloj
         AddHandler reloj.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If TypeOf f Is T AndAlso f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(CType(f, T)) Then
-                                           reloj.Stop()
+                                           If Not siempre Then reloj.Stop()
                                            vistos.Add(CType(f, T))
                                            accion(CType(f, T))
                                            Exit For
