@@ -48,6 +48,28 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub DatosDeIdentificacion_EditarContactoValidaElCorreoObligatorio()
+        RunOnUi(Sub()
+                    Dim principal = StartMainForm()
+                    principal.TreeView1.SelectedNode = BuscarNodo(principal.TreeView1.Nodes, 1)
+                    Assert.True(principal.UsrDatos1.Visible)
+                    Dim avisos As New List(Of String)
+                    Dim contacto = OnDialog(Of ContactForm)(Sub(f)
+                                                                avisos = Responder(DialogResult.OK)
+                                                                f.btnAceptar.PerformClick()
+                                                                Application.DoEvents()
+                                                                Assert.True(f.Visible)
+                                                                f.btnCancelar.PerformClick()
+                                                            End Sub)
+                    Dim enlace = principal.UsrDatos1.lnkModificar
+                    GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(enlace, {New LinkLabelLinkClickedEventArgs(enlace.Links(0))})
+                    Assert.Single(contacto)
+                    Assert.Single(avisos)
+                    Assert.Equal(DialogResult.Cancel, contacto(0).DialogResult)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Guardar_BarraYMenu_TerminanEnElAvisoDelProgramaYReactivanLaVentana()
         RunOnUi(Sub()
                     Dim principal = StartMainForm()
