@@ -10,6 +10,8 @@ Public Class MainFormTests
                     Assert.True(principal.UsrPrincipal1.Visible)
                     Assert.False(principal.MenuStrip.Visible)
                     Assert.True(principal.TreeView1.GetNodeCount(True) >= 12)
+                    ' Excel sólo se ofrece si se encuentra su proceso (nombre oculto)
+                    Assert.Equal(principal.PrintToolStripButton.Enabled, principal.ToolStripMenuItem1.Enabled)
                 End Sub)
     End Sub
 
