@@ -22,8 +22,9 @@ Public Module UiHelpers
                                    End Try
                                End Sub)
         hilo.SetApartmentState(ApartmentState.STA)
+        hilo.IsBackground = True
         hilo.Start()
-        If Not hilo.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("La prueba no terminó")
+        If Not hilo.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("La prueba no terminó")
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 
@@ -41,7 +42,8 @@ Public Module UiHelpers
                                        If TypeOf f Is T AndAlso f.Modal AndAlso f.Visible AndAlso Not vistos.Contains(CType(f, T)) Then
                                            If Not siempre Then reloj.Stop()
                                            vistos.Add(CType(f, T))
-                                           accion(CType(f, T))
+                                           ' tras el tic: la acción puede abrir otro bucle modal
+                                           f.BeginInvoke(New MethodInvoker(Sub() accion(CType(f, T))))
                                            Exit For
                                        End If
                                    Next
