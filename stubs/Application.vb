@@ -1,6 +1,5 @@
 ' Sustituto sencillo de Microsoft.Office.Interop.Excel (no hay Office ni COM): la aplicación Excel en memoria.
 ' Solo los miembros que llama el programa; CreateObject("excel.application") la encuentra por su ProgId.
-Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.Excel
 

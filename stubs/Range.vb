@@ -1,6 +1,5 @@
 ' Sustituto sencillo de Microsoft.Office.Interop.Excel: un rango de celdas de una hoja, con su valor,
 ' copiar y pegar, borrar (las celdas de debajo suben) y activar.
-Imports System.Text.RegularExpressions
 
 Namespace Microsoft.Office.Interop.Excel
 

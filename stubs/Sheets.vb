@@ -1,6 +1,5 @@
 ' Sustituto sencillo de Microsoft.Office.Interop.Excel: las hojas de un libro (Sheets) y una hoja (Worksheet),
 ' con sus celdas en memoria, su borrado y su protección.
-Imports System.Collections
 
 Namespace Microsoft.Office.Interop.Excel
 

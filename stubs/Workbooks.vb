@@ -1,8 +1,5 @@
 ' Sustituto sencillo de Microsoft.Office.Interop.Excel: los libros abiertos (Workbooks) y un libro (Workbook).
 ' Open lee de un archivo .xlsx los nombres de las hojas y los valores de sus celdas; un archivo que no existe da error.
-Imports System.IO
-Imports System.IO.Compression
-Imports System.Xml.Linq
 
 Namespace Microsoft.Office.Interop.Excel
 
