@@ -26,8 +26,7 @@ Public Class DeclarationsTests
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If Not f.Modal OrElse Not f.Visible OrElse tratados.Contains(f) Then Continue For
                                        tratados.Add(f)
-                                       Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       Dim texto As String = If(TypeOf f Is InstallErrorForm, CType(f, InstallErrorForm).lbMensajeError.Text, If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
+                                       Dim texto As String = If(TypeOf f Is InstallErrorForm, CType(f, InstallErrorForm).lbMensajeError.Text, TextoDe(f))
                                        vistos.Add(f.GetType().Name & ": " & texto)
                                        If TypeOf f Is InstallErrorForm Then f.Hide() Else accion(f)
                                        Exit For

@@ -63,8 +63,7 @@ Public Class MainFormTests
                                                                 Assert.True(f.Visible)
                                                                 f.btnCancelar.PerformClick()
                                                             End Sub)
-                    Dim enlace = principal.UsrDatos1.lnkModificar
-                    GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(enlace, {New LinkLabelLinkClickedEventArgs(enlace.Links(0))})
+                    ClickLink(principal.UsrDatos1.lnkModificar)
                     Assert.Single(contacto)
                     Assert.Single(avisos)
                     Assert.Equal(DialogResult.Cancel, contacto(0).DialogResult)
@@ -168,7 +167,7 @@ Public Class MainFormTests
         Dim textos As New List(Of String)
         OnDialog(Of Form)(Sub(f)
                                            If f.GetType().Name <> "MessageBoxForm" Then Return
-                                           textos.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                           textos.Add(TextoDe(f))
                                            f.DialogResult = resultado
                                        End Sub, True)
         Return textos

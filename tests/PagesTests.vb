@@ -28,11 +28,6 @@ Public Class PagesTests
         t.Start()
     End Sub
 
-    Private Shared Sub Click(ByVal l As LinkLabel)
-        Dim lk As LinkLabel.Link = If(l.Links.Count > 0, l.Links(0), New LinkLabel.Link())
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(lk)})
-    End Sub
-
     Private Shared Function Host(ByVal page As Control) As Form
         Dim f As New Form With {.Size = New Drawing.Size(1000, 700), .ShowInTaskbar = False}
         page.Dock = DockStyle.Fill
@@ -63,7 +58,7 @@ Public Class PagesTests
         Try
             If read IsNot Nothing Then
                 OnModals(log, Accept, Answer, Cancel)
-                Click(lst.lnkInsertar)
+                ClickLink(lst.lnkInsertar)
                 Assert.Equal(0, lst.ListView1.Items.Count)
             End If
             Dim it As New ListViewItem("1")
@@ -77,12 +72,12 @@ Public Class PagesTests
                                   log.Add("read:" & read(f))
                                   Cancel(f)
                               End Sub)
-                Click(lst.lnkEditar)
+                ClickLink(lst.lnkEditar)
             End If
             OnModals(log, Answer)
-            Click(lst.lnkEliminar)
+            ClickLink(lst.lnkEliminar)
             OnModals(log, Answer)
-            Click(lst.lnkEliminarTodo)
+            ClickLink(lst.lnkEliminarTodo)
             Assert.Equal(1, lst.ListView1.Items.Count)
         Finally
             Done(h)
@@ -130,7 +125,7 @@ Public Class PagesTests
                               d.CCajaTextoInternet.Texto = ""
                               Accept(f)
                           End Sub, Answer, Cancel)
-            Click(p.lnkModificar)
+            ClickLink(p.lnkModificar)
         Finally
             Done(h)
         End Try

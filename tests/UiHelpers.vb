@@ -57,6 +57,18 @@ Public Module UiHelpers
         Return CType(raiz.Controls.Find(nombre, True).First(), T)
     End Function
 
+    ' Pulsa un enlace como lo haría el usuario (LinkLabel no tiene PerformClick).
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        Dim lk As LinkLabel.Link = If(l.Links.Count > 0, l.Links(0), New LinkLabel.Link())
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(lk)})
+    End Sub
+
+    ' El texto de un MessageBox de Mono (o el título de cualquier otro formulario).
+    Public Function TextoDe(ByVal f As Form) As String
+        Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(campo Is Nothing, f.Text, CStr(campo.GetValue(f)))
+    End Function
+
     ' Arranca el formulario principal como lo hace My.Application.OnCreateMainForm.
     Public Function StartMainForm() As MainForm
         Dim principal As MainForm = Global.App.Controls.My.MyProject.Forms.MainForm
