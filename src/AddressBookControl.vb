@@ -154,6 +154,7 @@ Partial Public Class AddressBookControl
                     CListview1.UpdateCountLabel()
                 Catch ex As Exception
                     Err = ex
+                    MessageBox.Show(Err.Message, StringDecoder.DecodeString(""), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
         End Select
     End Sub

@@ -199,7 +199,7 @@ Partial Public Class AuditExcelWriter
         xls.Range(_cInscripcionesOtrosPaisesRangoPlantillaX & _intInscripcionesOtrosPaisesRangoPlantillaX, _cInscripcionesOtrosPaisesRangoPlantillaY & _intInscripcionesOtrosPaisesRangoPlantillaY).Copy()
 
         'Copiamos el rango tantas veces como sea necesario
-        xls.Range(_cInscripcionesOtrosPaisesRangoPlantillaX & _intInscripcionesOtrosPaisesRangoPlantillaY + 1, _cInscripcionesOtrosPaisesRangoPlantillaY & _intInscripcionesOtrosPaisesRangoPlantillaY + ((dtIscripcionesMercantilesotrosPaises.Table.Rows.Count - 1) * 2)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
+        If dtIscripcionesMercantilesotrosPaises.Table.Rows.Count > 1 Then xls.Range(_cInscripcionesOtrosPaisesRangoPlantillaX & _intInscripcionesOtrosPaisesRangoPlantillaY + 1, _cInscripcionesOtrosPaisesRangoPlantillaY & _intInscripcionesOtrosPaisesRangoPlantillaY + ((dtIscripcionesMercantilesotrosPaises.Table.Rows.Count - 1) * 2)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
 
 
         For Each drRowViewIMOtrosPaises As DataRowView In dtIscripcionesMercantilesotrosPaises

@@ -18,7 +18,7 @@ Partial Public Class AuditExcelWriter
                        CStr(_intPersonalAuditorRangoPlantillaX), _
                        CStr(_cPersonalAuditorRangoPlantillaY) & _
                        CStr(_intPersonalAuditorRangoPlantillaY)).Copy()
-        aHojaNew.Range(CStr(_cPersonalAuditorRangoPlantillaX) & _
+        If P_Personal_Auditor.Count > 1 Then aHojaNew.Range(CStr(_cPersonalAuditorRangoPlantillaX) & _
                        CStr(_intPersonalAuditorRangoPlantillaY + 1), _
                        CStr(_cPersonalAuditorRangoPlantillaY) & _
                        CStr(_intPersonalAuditorRangoPlantillaY + (P_Personal_Auditor.Count - 1) * 3)). _
@@ -56,7 +56,7 @@ Partial Public Class AuditExcelWriter
                        CStr(_intPersonalNoAuditorRangoPlantillaX), _
                        CStr(_cPersonalNoAuditorRangoPlantillaY) & _
                        CStr(_intPersonalNoAuditorRangoPlantillaY)).Copy()
-        aHojaNew.Range(CStr(_cPersonalNoAuditorRangoPlantillaX) & _
+        If dvPersonalNoAuditor.Count > 1 Then aHojaNew.Range(CStr(_cPersonalNoAuditorRangoPlantillaX) & _
                        CStr(_intPersonalNoAuditorRangoPlantillaY + 1), _
                        CStr(_cPersonalNoAuditorRangoPlantillaY) & _
                        CStr(_intPersonalNoAuditorRangoPlantillaY + (dvPersonalNoAuditor.Count - 1) * 3)). _
@@ -107,7 +107,7 @@ Partial Public Class AuditExcelWriter
                                CStr(_intRedSociedadRangoPlantillaX), _
                                CStr(_cRedSociedadRangoPlantillaY) & _
                                CStr(_intRedSociedadRangoPlantillaY)).Copy()
-                aHojaNew.Range(CStr(_cRedSociedadRangoPlantillaX) & _
+                If DV_Red_Sociedad.Count > 1 Then aHojaNew.Range(CStr(_cRedSociedadRangoPlantillaX) & _
                                CStr(_intRedSociedadRangoPlantillaY + 1), _
                                CStr(_cRedSociedadRangoPlantillaY) & _
                                CStr(_intRedSociedadRangoPlantillaY + (DV_Red_Sociedad.Count - 1) * 3)). _

@@ -14,7 +14,7 @@ Partial Public Class AuditExcelWriter
                 r = -1
                 ReDim aCells(DT.Count * 3, 8)
                 .Range(_cCoauditoriasRangoPlantillaX & CStr(19), _cCoauditoriasRangoPlantillaY & CStr(_intCoauditoriasRangoPlantillaY)).Copy()
-                .Range(_cCoauditoriasRangoPlantillaX & CStr(22), _cCoauditoriasRangoPlantillaY & CStr(_intCoauditoriasRangoPlantillaY + ((DT.Count - 1) * 3))).PasteSpecial(Microsoft.Office.Interop.Excel.XlPasteType.xlPasteAll, Microsoft.Office.Interop.Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
+                If DT.Count > 1 Then .Range(_cCoauditoriasRangoPlantillaX & CStr(22), _cCoauditoriasRangoPlantillaY & CStr(_intCoauditoriasRangoPlantillaY + ((DT.Count - 1) * 3))).PasteSpecial(Microsoft.Office.Interop.Excel.XlPasteType.xlPasteAll, Microsoft.Office.Interop.Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
                 For Each o As DataRowView In DT
                     r += 1
                     aCells(r, _intCoauditoriasNIF) = o(fcAux.NIF).ToString()

@@ -120,7 +120,7 @@ Partial Public Class AuditExcelWriter
         Dim aMatrizHermesRedAudi(dvFacturacionRedesAuditoras.Table.Rows.Count * 2 + 1, columnas) As Object 'Matriz bidimensional con igual rango que del libro y tipo object
         Dim cont As Integer = -1
         hojaTrabajoFact.Range(_cFactRedAuditadaRangoPlantillaX & 18, _cFactRedAuditadaRangoPlantillaY & _intFactRedAuditadaRangoPlantillaY).Copy() 'Copiamos la plantilla
-        hojaTrabajoFact.Range(_cFactRedAuditadaRangoPlantillaX & 20, _cFactRedAuditadaRangoPlantillaY & _intFactRedAuditadaRangoPlantillaY + ((dvFacturacionRedesAuditoras.Count - 1) * 2)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
+        If dvFacturacionRedesAuditoras.Count > 1 Then hojaTrabajoFact.Range(_cFactRedAuditadaRangoPlantillaX & 20, _cFactRedAuditadaRangoPlantillaY & _intFactRedAuditadaRangoPlantillaY + ((dvFacturacionRedesAuditoras.Count - 1) * 2)).PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
         ' Utilizamos bucle para rellenar la matriz 
         For Each rowView As DataRowView In dvFacturacionRedesAuditoras
 

@@ -33,7 +33,7 @@ Friend Class CodeValidator
             aCodigoNIF(intContador) = sCadenaNif.Chars(intContador - 1).ToString.ToUpper
         Next
 
-        If (Not aCodigoNIF(1) Like "[0-9]") Then
+        If (Not aCodigoNIF(1) Like "[0-9]") Or Not sCadenaNif.Substring(1, 7) Like "#######" Then
             Return Nothing
         End If
 
@@ -111,7 +111,7 @@ Friend Class CodeValidator
     Private Shared Function ValidateNie(ByVal num As String) As Boolean
         Dim doc, ccaa As String
         If num.Length = 9 Then
-            If num.StartsWith(StringDecoder.DecodeString("Y")) Or num.StartsWith(StringDecoder.DecodeString("X")) Or num.StartsWith(StringDecoder.DecodeString("[")) Then
+            If (num.StartsWith(StringDecoder.DecodeString("Y")) Or num.StartsWith(StringDecoder.DecodeString("X")) Or num.StartsWith(StringDecoder.DecodeString("["))) And num.Substring(1, 7) Like "#######" Then
                 ccaa = num.Substring(0, 1)
                 ccaa = ccaa.Replace(StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("1"))
 

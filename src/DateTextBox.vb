@@ -123,7 +123,7 @@ Public Class DateTextBox
         If MaskedTextBox1.Text = "__/__/____" Then Exit Sub
         If MaskedTextBox1.Text.Length <> 10 Or Not IsDate(MaskedTextBox1.Text) Then
             Call mostrar_error()
-        ElseIf CDate(MaskedTextBox1.Text) < CDate(_MinFecha) Or CDate(MaskedTextBox1.Text) > CDate(_MaxFecha) Then
+        ElseIf (_MinFecha <> "" AndAlso CDate(MaskedTextBox1.Text) < CDate(_MinFecha)) Or (_MaxFecha <> "" AndAlso CDate(MaskedTextBox1.Text) > CDate(_MaxFecha)) Then
             Call mostrar_error()
         End If
     End Sub

@@ -179,6 +179,7 @@ Public Class DocumentListControl
                 miLVItem.SubItems.Add(row(StringDecoder.DecodeString("")).ToString)
                 miLVItem.SubItems.Add(row(StringDecoder.DecodeString("")).ToString)
                 miLVItem.SubItems.Add(row(StringDecoder.DecodeString("")).ToString)
+                miLVItem.SubItems.Add(row(StringDecoder.DecodeString("")).ToString)
                 miLVItem.SubItems.Add(IIf(row(StringDecoder.DecodeString("")), StringDecoder.DecodeString("Y"), StringDecoder.DecodeString("")))
                 miLVItem.Tag = CListview1.ListView1.Items.Count
                 miLVItem.Selected = True

@@ -364,6 +364,7 @@ Partial Public Class MainForm
             Case DialogResult.Yes
                 Try
                     SaveDeclarationWithProgress(Nothing, Nothing)
+                    If _guardadoFallido Then Exit Sub
                     AppGlobals.Declaracion.CloseDeclaration()
                     UsrPrincipal1.ReloadModelList()
                     AppGlobals.ResetState()
@@ -411,6 +412,8 @@ Partial Public Class MainForm
         ToolStrip.Visible = Not ToolStrip.Visible
     End Sub
 
+    Private _guardadoFallido As Boolean
+
     Private Sub SaveDeclarationWithProgress(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToolStripButton.Click
         Me.Cursor = Cursors.WaitCursor
         SetControlsEnabled(False)
@@ -418,9 +421,11 @@ Partial Public Class MainForm
         pnlCarga.Visible = True
         pnlCarga.BringToFront()
         Me.Refresh()
+        _guardadoFallido = False
         Try
             AppGlobals.Declaracion.SaveChanges()
         Catch ex As Exception
+            _guardadoFallido = True
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         Finally
             pnlCarga.Visible = False
@@ -449,6 +454,7 @@ Partial Public Class MainForm
                             AppGlobals.Declaracion.MarkModified(frm.CCajaTexto1.Texto)
                         Catch ex As Exception
                             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
+                            Exit Sub
                         Finally
                             pnlCarga.Visible = False
                             SetControlsEnabled(True)

@@ -190,12 +190,12 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Telefono/Fax")
+                                    AC = objDoc.CreateAttribute("TelefonoFax")
                                     AC.Value = .Items(i).SubItems(7).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Correo Electronico")
+                                    AC = objDoc.CreateAttribute("CorreoElectronico")
                                     AC.Value = .Items(i).SubItems(8).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -215,7 +215,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Nombre Contacto")
+                                    AC = objDoc.CreateAttribute("NombreContacto")
                                     AC.Value = .Items(i).SubItems(12).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -225,22 +225,22 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Pais ubicación Servidores")
+                                    AC = objDoc.CreateAttribute("PaisUbicaciónServidores")
                                     AC.Value = .Items(i).SubItems(15).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Direccion Servidores")
+                                    AC = objDoc.CreateAttribute("DireccionServidores")
                                     AC.Value = .Items(i).SubItems(16).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Propiedad Servidores")
+                                    AC = objDoc.CreateAttribute("PropiedadServidores")
                                     AC.Value = .Items(i).SubItems(17).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Empresa que proporciona Servidores")
+                                    AC = objDoc.CreateAttribute("EmpresaQueProporcionaServidores")
                                     AC.Value = .Items(i).SubItems(18).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -299,7 +299,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Telefono/Fax")
+                                    AC = objDoc.CreateAttribute("TelefonoFax")
                                     AC.Value = .Items(o).SubItems(6).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -392,7 +392,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Correo Electronico")
+                                    AC = objDoc.CreateAttribute("CorreoElectronico")
                                     AC.Value = .Items(a).SubItems(6).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -402,7 +402,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Pais de Residencia")
+                                    AC = objDoc.CreateAttribute("PaisDeResidencia")
                                     AC.Value = Split(.Items(a).SubItems(7).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -412,12 +412,12 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Telefono Contacto")
+                                    AC = objDoc.CreateAttribute("TelefonoContacto")
                                     AC.Value = .Items(a).SubItems(11).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Puesto Auditor1")
+                                    AC = objDoc.CreateAttribute("PuestoAuditor1")
                                     AC.Value = Split(.Items(a).SubItems(12).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -427,27 +427,27 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F Inicio funciones en el puesto")
+                                    AC = objDoc.CreateAttribute("FInicioFuncionesEnElPuesto")
                                     AC.Value = .Items(a).SubItems(13).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F Final funciones en el puesto")
+                                    AC = objDoc.CreateAttribute("FFinalFuncionesEnElPuesto")
                                     AC.Value = .Items(a).SubItems(16).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Socio/empleado corporaciones")
+                                    AC = objDoc.CreateAttribute("SocioEmpleadoCorporaciones")
                                     AC.Value = Split(.Items(a).SubItems(17).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Fecha Contratacion")
+                                    AC = objDoc.CreateAttribute("FechaContratacion")
                                     AC.Value = Split(.Items(a).SubItems(17).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Fecha Cese")
+                                    AC = objDoc.CreateAttribute("FechaCese")
                                     AC.Value = .Items(a).SubItems(18).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -483,7 +483,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Correo Electronico")
+                                    AC = objDoc.CreateAttribute("CorreoElectronico")
                                     AC.Value = .Items(nA).SubItems(5).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -493,12 +493,12 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Pais de Residencia")
+                                    AC = objDoc.CreateAttribute("PaisDeResidencia")
                                     AC.Value = Split(.Items(nA).SubItems(6).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Telefono Contacto")
+                                    AC = objDoc.CreateAttribute("TelefonoContacto")
                                     AC.Value = .Items(nA).SubItems(7).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -521,7 +521,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Puesto Auditor1")
+                                    AC = objDoc.CreateAttribute("PuestoAuditor1")
                                     AC.Value = Split(.Items(nA).SubItems(10).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -545,7 +545,7 @@ Partial Public Class MainForm
                                         CP2.Attributes.Append(AC)
                                         CP1.AppendChild(CP2)
 
-                                        AC = objDoc.CreateAttribute("F Inicio EntidadCorporación")
+                                        AC = objDoc.CreateAttribute("FInicioEntidadCorporación")
                                         AC.Value = F
                                         CP2.Attributes.Append(AC)
                                         CP1.AppendChild(CP2)
@@ -555,7 +555,7 @@ Partial Public Class MainForm
                                         CP2.Attributes.Append(AC)
                                         CP1.AppendChild(CP2)
 
-                                        AC = objDoc.CreateAttribute("F Inicio EntidadCorporación")
+                                        AC = objDoc.CreateAttribute("FInicioEntidadCorporación")
                                         AC.Value = Split(F, "-")(1)
                                         CP2.Attributes.Append(AC)
                                         CP1.AppendChild(CP2)
@@ -622,17 +622,17 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Numero Auditor")
+                                    AC = objDoc.CreateAttribute("NumeroAuditor")
                                     AC.Value = .Items(fr).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Nombre Apellidos auditor nacional firmante")
+                                    AC = objDoc.CreateAttribute("NombreApellidosAuditorNacionalFirmante")
                                     AC.Value = .Items(fr).SubItems(2).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Fecha Firma")
+                                    AC = objDoc.CreateAttribute("FechaFirma")
                                     AC.Value = .Items(fr).SubItems(3).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -677,7 +677,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Numero Correlativo")
+                                    AC = objDoc.CreateAttribute("NumeroCorrelativo")
                                     AC.Value = .Items(i).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -712,12 +712,12 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Denominacion Social")
+                                    AC = objDoc.CreateAttribute("DenominacionSocial")
                                     AC.Value = .Items(i).SubItems(8).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Informe Inscrito MVNR")
+                                    AC = objDoc.CreateAttribute("InformeInscritoMVNR")
                                     AC.Value = .Items(i).SubItems(9).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -733,37 +733,37 @@ Partial Public Class MainForm
                                     Dim PaisSede As String = IIf(.Items(i).SubItems(11).Text = "", 1, 0)
                                     Dim FechaCierre As String = IIf(.Items(i).SubItems(12).Text = "", 1, 0)
 
-                                    AC = objDoc.CreateAttribute("Pais Ubicación Sede Sociedad")
+                                    AC = objDoc.CreateAttribute("PaisUbicaciónSedeSociedad")
                                     AC.Value = PaisSede
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Fecha CierreEjercicio")
+                                    AC = objDoc.CreateAttribute("FechaCierreEjercicio")
                                     AC.Value = FechaCierre
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Estados CUentasAnuales")
+                                    AC = objDoc.CreateAttribute("EstadosCUentasAnuales")
                                     AC.Value = .Items(i).SubItems(13).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Informe PropuestaAplicacionBeneficios")
+                                    AC = objDoc.CreateAttribute("InformePropuestaAplicacionBeneficios")
                                     AC.Value = .Items(i).SubItems(14).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Fecha Inicio Encarg")
+                                    AC = objDoc.CreateAttribute("FechaInicioEncarg")
                                     AC.Value = .Items(i).SubItems(15).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Agrup auditorias y informes especiales")
+                                    AC = objDoc.CreateAttribute("AgrupAuditoriasYInformesEspeciales")
                                     AC.Value = .Items(i).SubItems(16).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Del grupo Intrag")
+                                    AC = objDoc.CreateAttribute("DelGrupoIntrag")
                                     AC.Value = IIf(.Items(i).SubItems(17).Text = "", 1, 0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -778,52 +778,52 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("FD Inicial")
+                                    AC = objDoc.CreateAttribute("FDInicial")
                                     AC.Value = Split(.Items(i).SubItems(23).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("FD Final")
+                                    AC = objDoc.CreateAttribute("FDFinal")
                                     AC.Value = Split(.Items(i).SubItems(23).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("E Inicial")
+                                    AC = objDoc.CreateAttribute("EInicial")
                                     AC.Value = Split(.Items(i).SubItems(24).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("E Final")
+                                    AC = objDoc.CreateAttribute("EFinal")
                                     AC.Value = Split(.Items(i).SubItems(24).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F1I inicial")
+                                    AC = objDoc.CreateAttribute("F1IInicial")
                                     AC.Value = Split(.Items(i).SubItems(25).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F1F final")
+                                    AC = objDoc.CreateAttribute("F1FFinal")
                                     AC.Value = Split(.Items(i).SubItems(25).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F2I inicial")
+                                    AC = objDoc.CreateAttribute("F2IInicial")
                                     AC.Value = Split(.Items(i).SubItems(26).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F2F final")
+                                    AC = objDoc.CreateAttribute("F2FFinal")
                                     AC.Value = Split(.Items(i).SubItems(26).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F3I inicial")
+                                    AC = objDoc.CreateAttribute("F3IInicial")
                                     AC.Value = Split(.Items(i).SubItems(27).Text, "-")(0)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("F3F final")
+                                    AC = objDoc.CreateAttribute("F3FFinal")
                                     AC.Value = Split(.Items(i).SubItems(27).Text, "-")(1)
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -838,7 +838,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("Num Inf trabInf")
+                                    AC = objDoc.CreateAttribute("NumInfTrabInf")
                                     AC.Value = .Items(i).SubItems(32).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -943,7 +943,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("IP total")
+                                    AC = objDoc.CreateAttribute("IPTotal")
                                     AC.Value = .Items(i).SubItems(7).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
@@ -1008,7 +1008,7 @@ Partial Public Class MainForm
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)
 
-                                    AC = objDoc.CreateAttribute("IP total")
+                                    AC = objDoc.CreateAttribute("IPTotal")
                                     AC.Value = .Items(i).SubItems(7).Text
                                     CP2.Attributes.Append(AC)
                                     CP1.AppendChild(CP2)

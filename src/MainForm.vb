@@ -60,6 +60,7 @@ Partial Public Class MainForm
         Select Case MessageBox.Show(("¿Desea salir de la aplicación?"), StringDecoder.DecodeString("Vťɯͫѳ"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             Case DialogResult.Yes
                 SaveDeclarationWithProgress(Nothing, Nothing)
+                e.Cancel = _guardadoFallido
             Case DialogResult.No
             Case DialogResult.Cancel
                 e.Cancel = True

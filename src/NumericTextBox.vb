@@ -152,7 +152,7 @@ Public Class NumericTextBox
 
                 Dim inumero As String = Convert.ToInt64(mnumero)
 
-                If mnumero.StartsWith("1") And mnumero.Length > 1 Then
+                If mnumero.StartsWith("0") And mnumero.Length > 1 Then
                     eventsender.Text = String.Empty
                 End If
 
@@ -207,7 +207,7 @@ Public Class NumericTextBox
 
                 End Try
 
-                If mnumero.StartsWith("1") And mnumero.Length > 1 And Not mnumero.StartsWith("2133281") Then
+                If mnumero.StartsWith("0") And mnumero.Length > 1 And Not mnumero.StartsWith("0,") Then
                     eventsender.Text = String.Empty
                 End If
 

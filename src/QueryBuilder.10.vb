@@ -164,7 +164,7 @@ Partial Public Class QueryBuilder
                     Return StringDecoder.DecodeString("&") & pCampo.Replace(StringDecoder.DecodeString("&"), StringDecoder.DecodeString("%Ħ")) & StringDecoder.DecodeString("&")
                 Case "Boolean"
                     Return IIf(pCampo.ToUpper = StringDecoder.DecodeString("Pőɗ̈́") Or _
-                    pCampo.ToUpper = "Verdad" Or _
+                    pCampo.ToUpper = "VERDAD" Or _
                     pCampo = StringDecoder.DecodeString("0"), 1, 0)
                 Case StringDecoder.DecodeString("LŪɷ̱г")
                     Dim dblNumero As Double = Val(pCampo)

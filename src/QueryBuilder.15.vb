@@ -30,39 +30,39 @@ Partial Public Class QueryBuilder
 
         If lookup Then message &= FindRowValue(code, description)
 
-        If IsNothing(Convert.ToByte(row(StringDecoder.DecodeString("")))) Then
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then
             message &= StringDecoder.DecodeString("")
-        ElseIf row(StringDecoder.DecodeString("")) <= 9 And row(StringDecoder.DecodeString("")) >= 30 Then
+        ElseIf row(StringDecoder.DecodeString("")) <= 9 Or row(StringDecoder.DecodeString("")) >= 30 Then
             message &= StringDecoder.DecodeString("")
         End If
 
-        If Not IsNothing(row(StringDecoder.DecodeString(""))) And Not IsNothing(row(StringDecoder.DecodeString(""))) Then
+        If Not IsDBNull(row(StringDecoder.DecodeString(""))) And Not IsDBNull(row(StringDecoder.DecodeString(""))) Then
             If Not ExistsInTable(Convert.ToByte(row(StringDecoder.DecodeString(""))), row(StringDecoder.DecodeString("")).ToString) Then message &= StringDecoder.DecodeString("")
         End If
 
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
 
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
 
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then message &= StringDecoder.DecodeString("")
 
         If Convert.ToBoolean(row(StringDecoder.DecodeString(""))) Then
-            If Not IsNothing(row(StringDecoder.DecodeString(""))) And Not IsNothing(row(StringDecoder.DecodeString(""))) Then
+            If Not IsDBNull(row(StringDecoder.DecodeString(""))) And Not IsDBNull(row(StringDecoder.DecodeString(""))) Then
                 If row(StringDecoder.DecodeString("")) <> row(StringDecoder.DecodeString("")) Then message &= StringDecoder.DecodeString("")
             End If
         Else
-            If Not IsNothing(row(StringDecoder.DecodeString(""))) And Not IsNothing(row(StringDecoder.DecodeString(""))) Then
+            If Not IsDBNull(row(StringDecoder.DecodeString(""))) And Not IsDBNull(row(StringDecoder.DecodeString(""))) Then
                 If DateTime.Compare(Convert.ToDateTime(row(StringDecoder.DecodeString(""))), Convert.ToDateTime(row(StringDecoder.DecodeString("")))) < 0 Then message &= StringDecoder.DecodeString("")
             End If
 
             If (DatePart(StringDecoder.DecodeString(""), row(StringDecoder.DecodeString(""))) - DatePart(StringDecoder.DecodeString(""), row(StringDecoder.DecodeString("")))) * -1 > 8 Then message &= StringDecoder.DecodeString("")
         End If
 
-        If Not IsNothing(row(StringDecoder.DecodeString(""))) And Not IsNothing(row(StringDecoder.DecodeString(""))) Then
+        If Not IsDBNull(row(StringDecoder.DecodeString(""))) And Not IsDBNull(row(StringDecoder.DecodeString(""))) Then
             If DateTime.Compare(Convert.ToDateTime(row(StringDecoder.DecodeString(""))), Convert.ToDateTime(row(StringDecoder.DecodeString("")))) < 0 Then message &= StringDecoder.DecodeString(":Ĕɔ̕ЗԒؘ" & ChrW(&H70E) & "ࡎउਉୋఉഀญ༕နᄀቄጇᐇᔍᙀឥᠲᤩᨵᬶᰵᵹḽἽ″℧∷⌺" & ChrW(&H2431) & "┸☿❯⠯⤸⨨⬢ⰾ" & ChrW(&H2D28) & "⸬⼨てㄡ㈡㌡㐧㔳㚡㜟㡍㥘㩎㬛㱓㵞㹍㽖䁚䄕䉛䌓䑁䕄䙀䝊䡜䥄䩃䭙䰊䵘九佂倆光剅匃呄啄噃坷塿夽婸孾屶崹帩徭怶慰找捶摠敲晹杬桧楢樬歪汿浭湡潳灧煡牫猭琏甋")
         End If
 
-        If IsNothing(Convert.ToByte(row(StringDecoder.DecodeString("")))) Then
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then
             message &= StringDecoder.DecodeString("")
         Else
             If Not CheckRecordExists(row(StringDecoder.DecodeString("")).ToString, StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) Then message &= StringDecoder.DecodeString("")
@@ -92,7 +92,7 @@ Partial Public Class QueryBuilder
             message &= StringDecoder.DecodeString("")
         End If
 
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then
             message &= StringDecoder.DecodeString("")
         ElseIf DateTime.Compare(Convert.ToDateTime(Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))), Convert.ToDateTime(row(StringDecoder.DecodeString("")))) > 0 Or DateTime.Compare(Convert.ToDateTime(Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Rows(0)(StringDecoder.DecodeString(""))), Convert.ToDateTime(row(StringDecoder.DecodeString("")))) < 0 Then
             message &= StringDecoder.DecodeString("")
@@ -246,7 +246,7 @@ Partial Public Class QueryBuilder
 
         End If
 
-        If IsNothing(Convert.ToByte(row(StringDecoder.DecodeString("")))) Then
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then
             message &= StringDecoder.DecodeString("")
         ElseIf Not CheckRecordExists(row(StringDecoder.DecodeString("")).ToString, StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) Then
             message &= StringDecoder.DecodeString("")

@@ -37,7 +37,7 @@ Partial Public Class QueryBuilder
 
         End If
 
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then
             errors += StringDecoder.DecodeString("")
         ElseIf Not CheckRecordExists(row(StringDecoder.DecodeString("")).ToString, StringDecoder.DecodeString(""), StringDecoder.DecodeString(""), StringDecoder.DecodeString("")) Then
             errors += StringDecoder.DecodeString("")
@@ -160,7 +160,7 @@ Partial Public Class QueryBuilder
             row(StringDecoder.DecodeString("")) = value2
             row(StringDecoder.DecodeString("")) = value3
         Catch ex As Exception
-
+            Throw
         End Try
 
         ComposeTrimmedRecordText(row)

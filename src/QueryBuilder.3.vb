@@ -43,7 +43,7 @@ Partial Public Class QueryBuilder
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & id)
         For Each row As DataRow In matches
             EnsureUnique(row(StringDecoder.DecodeString("PartNo")).ToString(), id)
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub
@@ -55,7 +55,7 @@ Partial Public Class QueryBuilder
     Public Sub DeleteMatchingId(ByVal id As Integer)
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") & id)
         For Each row As DataRow In matches
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class QueryBuilder
     Public Sub RemoveByPairNoAccept(ByVal keyPair As String)
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(0) + StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(1))
         For Each row As DataRow In matches
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class QueryBuilder
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(1) + StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(0))
         For Each row As DataRow In matches
             AssertKeyUnique(Split(keyPair, StringDecoder.DecodeString(";"))(1))
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub
@@ -181,7 +181,7 @@ Partial Public Class QueryBuilder
     Public Sub RemoveByKeyNoAccept(ByVal keyPair As String)
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(0) + StringDecoder.DecodeString("") + Split(keyPair, StringDecoder.DecodeString(";"))(1) + StringDecoder.DecodeString("&"))
         For Each row As DataRow In matches
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class QueryBuilder
     Public Sub RemoveByName(ByVal name As String)
         Dim matches() As DataRow = Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).Select(StringDecoder.DecodeString("") + name + StringDecoder.DecodeString("&"))
         For Each row As DataRow In matches
-            matches(0).Delete()
+            row.Delete()
         Next
         Me(StringDecoder.DecodeString(""), False, StringDecoder.DecodeString(""), StringDecoder.DecodeString("")).AcceptChanges()
     End Sub

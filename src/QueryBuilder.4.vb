@@ -32,8 +32,8 @@ Partial Public Class QueryBuilder
             errors = errors + StringDecoder.DecodeString("")
         End If
         If Convert.ToInt16(row(StringDecoder.DecodeString(""))) = 0 Then errors = errors + StringDecoder.DecodeString("")
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then errors = errors + StringDecoder.DecodeString("")
-        If IsNothing(row(StringDecoder.DecodeString(""))) Then errors = errors + StringDecoder.DecodeString("")
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then errors = errors + StringDecoder.DecodeString("")
+        If IsDBNull(row(StringDecoder.DecodeString(""))) Then errors = errors + StringDecoder.DecodeString("")
         If Convert.ToDateTime(row(StringDecoder.DecodeString(""))) < _
                                 Convert.ToDateTime(StringDecoder.DecodeString("6Ĵȫ̲вԮ") + (Convert.ToInt16(row(StringDecoder.DecodeString(""))) - 1) _
                                    .ToString) Or _

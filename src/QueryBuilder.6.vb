@@ -83,12 +83,12 @@ Partial Public Class QueryBuilder
                 message += StringDecoder.DecodeString("")
             End If
 
-            If IsNothing(dr.Item(StringDecoder.DecodeString(""))) Then
+            If IsDBNull(dr.Item(StringDecoder.DecodeString(""))) Then
                 message = message + StringDecoder.DecodeString("")
                 dateError = True
             End If
 
-            If IsNothing(dr.Item(StringDecoder.DecodeString(""))) Then
+            If IsDBNull(dr.Item(StringDecoder.DecodeString(""))) Then
                 message = message + StringDecoder.DecodeString("")
                 dateError = True
             End If

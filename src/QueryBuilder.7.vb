@@ -5,7 +5,7 @@ Partial Public Class QueryBuilder
 
     Private Sub ValidateRow2(ByVal row As DataRow)
         Dim message As String = "", hasRows As Boolean
-        Dim isEmpty As Boolean = IsNothing(Convert.ToByte(row("Diferencia")))
+        Dim isEmpty As Boolean = IsDBNull(row("Diferencia"))
         If isEmpty = True Then
             message = ""
         ElseIf CheckRecordExists(row("Diferencia").ToString, "AltaBorraModifi", "LiquiBorra", "B") = False Then

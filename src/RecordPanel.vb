@@ -114,35 +114,35 @@ Public Class RecordPanel
 
             frmformulario.CCajaTextoNombre.Texto = item.SubItems.Item(2).Text
 
-            Select Case item.SubItems.Item(3).Text
+            Select Case Val(item.SubItems.Item(3).Text)
                 Case 5 : frmformulario.chk5.Checked = True
                 Case 1 : frmformulario.chk1.Checked = True
                 Case 2 : frmformulario.chk2.Checked = True
                 Case 3 : frmformulario.chk3.Checked = True
                 Case 4 : frmformulario.chk4.Checked = True
             End Select
-            Select Case item.SubItems.Item(4).Text
+            Select Case Val(item.SubItems.Item(4).Text)
                 Case 5 : frmformulario.chk5.Checked = True
                 Case 1 : frmformulario.chk1.Checked = True
                 Case 2 : frmformulario.chk2.Checked = True
                 Case 3 : frmformulario.chk3.Checked = True
                 Case 4 : frmformulario.chk4.Checked = True
             End Select
-            Select Case item.SubItems.Item(5).Text
+            Select Case Val(item.SubItems.Item(5).Text)
                 Case 5 : frmformulario.chk5.Checked = True
                 Case 1 : frmformulario.chk1.Checked = True
                 Case 2 : frmformulario.chk2.Checked = True
                 Case 3 : frmformulario.chk3.Checked = True
                 Case 4 : frmformulario.chk4.Checked = True
             End Select
-            Select Case item.SubItems.Item(6).Text
+            Select Case Val(item.SubItems.Item(6).Text)
                 Case 5 : frmformulario.chk5.Checked = True
                 Case 1 : frmformulario.chk1.Checked = True
                 Case 2 : frmformulario.chk2.Checked = True
                 Case 3 : frmformulario.chk3.Checked = True
                 Case 4 : frmformulario.chk4.Checked = True
             End Select
-            Select Case item.SubItems.Item(7).Text
+            Select Case Val(item.SubItems.Item(7).Text)
                 Case 5 : frmformulario.chk5.Checked = True
                 Case 1 : frmformulario.chk1.Checked = True
                 Case 2 : frmformulario.chk2.Checked = True

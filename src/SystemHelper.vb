@@ -44,6 +44,7 @@ Public Class SystemHelper
     Public Shared Sub SelectTreeNodeByTag(ByRef arbol As TreeView, ByVal id_texto_buscado As String)
         Dim nodo As TreeNode
         For Each nodo In arbol.Nodes
+            If nodo.Tag = id_texto_buscado Then arbol.SelectedNode = nodo
             FindNodeByTag(arbol, nodo, id_texto_buscado)
         Next
     End Sub

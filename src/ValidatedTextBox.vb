@@ -110,12 +110,12 @@ Public Class ValidatedTextBox
                         Me.TextBox1.Focus()
                     End If
                 Case ValidationType.Web
-                    If Me.Texto.StartsWith("http://") Or Me.Texto.StartsWith("https://") Then
+                    If Me.Texto.ToLower.StartsWith("http://") Or Me.Texto.ToLower.StartsWith("https://") Then
                         If Me.Texto.Length <= 6 Then
                             System.Windows.Forms.MessageBox.Show("Dirección WEB no válida.", "Validación", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                             Me.TextBox1.Focus()
                         Else
-                            If (Mid(Me.Texto, Len(Me.Texto) - 2, 1) <> "/") And (Mid(Me.Texto, Len(Me.Texto) - 3, 1) <> "/") And (Mid(Me.Texto, Len(Me.Texto) - 4, 1) <> "/") Then
+                            If (Mid(Me.Texto, Len(Me.Texto) - 2, 1) <> ".") And (Mid(Me.Texto, Len(Me.Texto) - 3, 1) <> ".") And (Mid(Me.Texto, Len(Me.Texto) - 4, 1) <> ".") Then
                                 System.Windows.Forms.MessageBox.Show("Dirección WEB no válida. Puede contener recortes en nuestra aplicación: ", "Validación", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                                 Me.TextBox1.Focus()
 

@@ -1,4 +1,4 @@
-' Trabajos de la ventana principal: arranque, navegación, menús y botones.
+﻿' Trabajos de la ventana principal: arranque, navegación, menús y botones.
 Public Class MainFormTests
 
     <Fact>
@@ -155,6 +155,14 @@ Public Class MainFormTests
                     Dim preguntas = Responder(DialogResult.No)
                     principal.SalirToolStripMenuItem.PerformClick()
                     Assert.True(principal.Visible)
+                    ' Con un modelo a la vista, Sí guarda antes de salir; si el guardado falla, la ventana sigue abierta
+                    principal.TreeView1.SelectedNode = BuscarNodo(principal.TreeView1.Nodes, 3)
+                    Dim avisos = Responder(DialogResult.Yes)
+                    principal.SalirToolStripMenuItem.PerformClick()
+                    Assert.Equal(2, avisos.Count)
+                    Assert.StartsWith("Error al insertar la fila", avisos(1))
+                    Assert.True(principal.Visible)
+                    GetType(MainForm).GetMethod("ShowHomePage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(principal, Nothing)
                     preguntas = Responder(DialogResult.Yes)
                     principal.SalirToolStripMenuItem.PerformClick()
                     Assert.Single(preguntas)

@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports System.Collections.Generic
 
 ' Data pages: each list job through the page's RecordListControl links and the dialog it opens.
@@ -103,6 +103,18 @@ Public Class PagesTests
     Public Sub OfficesAbroad()
         Dim p As New AddressBookControl
         AssertJobs(RunListJobs(p, p.CListview1, 12, Function(f) CType(f, AddressForm).CCajaTextoCiudad.Texto), "AddressForm", "3")
+        ' delete all, answered Yes, fails on the unloaded model: the page says so and keeps its row
+        p = New AddressBookControl
+        p.CListview1.ListView1.Items.Add("1")
+        Dim log As New List(Of String)
+        Dim h As Form = Host(p)
+        Try
+            OnModals(log, Sub(f) f.DialogResult = DialogResult.Yes, Sub(f) f.DialogResult = DialogResult.OK)
+            ClickLink(p.CListview1.lnkEliminarTodo)
+        Finally
+            Done(h)
+        End Try
+        Assert.True(log.Count = 2 AndAlso log(1).StartsWith("MessageBoxForm:"), String.Join(" | ", log))
     End Sub
 
     <Fact>
@@ -133,6 +145,41 @@ Public Class PagesTests
         ' (the text box upper-cases; the page's "NA" validity date is refused by the date box when the dialog closes)
         Assert.True(log.Count >= 4 AndAlso log(0).StartsWith("DeclarationForm:") AndAlso log(1) = "read:" & p.CEtiquetaInternet.Texto.ToUpper() AndAlso _
                     Not log(2).StartsWith("DeclarationForm:") AndAlso log(3).StartsWith("DeclarationForm:"), all)
+    End Sub
+
+    ' The rules the dialogs' input boxes rest on, on ordinary input: a date box with no bounds takes a valid date; a
+    ' number box takes a second digit after a 1; a web box takes a typed address (upper-cased as it is typed) that ends
+    ' in its domain; a company code with a letter inside is invalid.
+    <Fact>
+    Public Sub InputRules()
+        RunOnUi(Sub()
+                    Dim fecha As New DateTextBox, numero As New NumericTextBox, web As New ValidatedTextBox With {.Validar = ValidatedTextBox.ValidationType.Web}
+                    Dim h As New Form With {.ShowInTaskbar = False}
+                    h.Controls.AddRange({fecha, numero, web})
+                    h.Show()
+                    Dim avisos = OnDialog(Of Form)(Sub(f) f.DialogResult = DialogResult.OK, True)
+                    fecha.Fecha = "01/02/2020"
+                    fecha.ValidateDate()
+                    Assert.Equal("01/02/2020", fecha.Fecha)
+                    For Each tipo In {NumericTextBox.NumberType.Entero, NumericTextBox.NumberType.Decimales}
+                        numero.TipoNumero = tipo
+                        numero.Texto = "1"
+                        numero.TextBox1.SelectionStart = 1
+                        Dim tecla As New KeyPressEventArgs("2"c)
+                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(numero.TextBox1, New Object() {tecla})
+                        Assert.Equal("1", numero.Texto)
+                        Assert.False(tecla.Handled)
+                    Next
+                    ' typed, as the user does: the box upper-cases each key
+                    For Each c As Char In "http://www.auditores.es"
+                        Dim m As Message = Message.Create(web.TextBox1.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+                        GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(web.TextBox1, New Object() {m})
+                    Next
+                    Assert.Equal("HTTP://WWW.AUDITORES.ES", web.Texto)
+                    GetType(Control).GetMethod("OnValidating", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(web.TextBox1, New Object() {New ComponentModel.CancelEventArgs()})
+                    Assert.Empty(avisos)
+                    Assert.False(CodeValidator.CheckByRule(0, "1A3456789"))
+                End Sub)
     End Sub
 
     ' The staff, network, report and billing dialogs hold a DocumentInputBox, whose list of document types stops at a blank
