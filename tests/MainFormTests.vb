@@ -1,4 +1,4 @@
-﻿' Trabajos de la ventana principal: arranque, navegación, menús y botones.
+' Trabajos de la ventana principal: arranque, navegación, menús y botones.
 Public Class MainFormTests
 
     <Fact>

@@ -1,4 +1,4 @@
-﻿Imports System.Reflection
+Imports System.Reflection
 Imports System.Collections.Generic
 
 ' Data pages: each list job through the page's RecordListControl links and the dialog it opens.
