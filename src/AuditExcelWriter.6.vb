@@ -114,7 +114,7 @@ Partial Public Class AuditExcelWriter
         End If
 
         ' Definimos Variables
-        Dim np_interAntes As Integer = 0
+        Dim np_interAntes As Decimal = 0
         Dim np_intDespues As Integer = 0
         Dim columnas As Integer = 8
         Dim aMatrizHermesRedAudi(dvFacturacionRedesAuditoras.Table.Rows.Count * 2 + 1, columnas) As Object 'Matriz bidimensional con igual rango que del libro y tipo object

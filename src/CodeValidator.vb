@@ -33,7 +33,7 @@ Friend Class CodeValidator
             aCodigoNIF(intContador) = sCadenaNif.Chars(intContador - 1).ToString.ToUpper
         Next
 
-        If (Not aCodigoNIF(1) Like "[0-9]") Or Not sCadenaNif.Substring(1, 7) Like "#######" Then
+        If (Not aCodigoNIF(1) Like "[A-Z]") Or Not sCadenaNif.Substring(1, 7) Like "#######" Then
             Return Nothing
         End If
 

@@ -174,7 +174,7 @@ Public Class NumericTextBox
 
     Private Sub SoloNumerosDecimales(ByRef eventsender As System.Windows.Forms.TextBox, ByRef eventargs As System.Windows.Forms.KeyPressEventArgs)
 
-        If Asc(eventargs.KeyChar) = 9 Or Asc(eventargs.KeyChar) = System.Windows.Forms.Keys.Back Or eventargs.KeyChar = "-" Then
+        If Asc(eventargs.KeyChar) = 9 Or Asc(eventargs.KeyChar) = System.Windows.Forms.Keys.Back Or (eventargs.KeyChar = "-" And eventsender.SelectionStart = 0) Or eventargs.KeyChar = "," Then
 
             If InStr(eventsender.Text, eventargs.KeyChar, CompareMethod.Text) <> 0 Then
                 eventargs.Handled = True

@@ -93,7 +93,7 @@ Partial Public Class QueryBuilder
         End If
 
         If siIngresa Then
-            Dim intLong As Integer = Me("", False, "", "").Select("Modelo like '" & pRelacion & "&" & kCampo).Length
+            Dim intLong As Integer = Me("", False, "", "").Select("Modelo like '" & pRelacion & "&" & kCampo & "'").Length
             If intLong = 0 Then
                 Dim msgError As String = ("Ya existe una relación entre las entidades.")
                 Throw New Exception(msgError)
@@ -286,7 +286,8 @@ Partial Public Class QueryBuilder
                 Continue For
             End If
             _daAdaptador = New Odbc.OdbcDataAdapter( _
-            "SELECT * FROM " & drwTablas("TABLE_NAME") & " " & IdModelo, _Conexion)
+            "SELECT * FROM " & drwTablas("TABLE_NAME") & " WHERE Id=?", _Conexion)
+            _daAdaptador.SelectCommand.Parameters.AddWithValue("Id", IdModelo)
 
             _daAdaptador.Fill(_dsModelo, drwTablas("TABLE_NAME"))
             LoadTableColumns(drwTablas("TABLE_NAME"))

@@ -194,13 +194,15 @@ Partial Public Class QueryBuilder
         End If
         Dim Comando_Existe As OdbcCommand
         Dim Lector As OdbcDataReader
-        Comando_Existe = New OdbcCommand("SELECT * FROM MODELO WHERE ID=", _Conexion)
+        Comando_Existe = New OdbcCommand("SELECT * FROM MODELO WHERE ID=?", _Conexion)
+        Comando_Existe.Parameters.AddWithValue("ID", Id_Param)
         Comando_Existe.Transaction = _Comando.Transaction
         Lector = Comando_Existe.ExecuteReader
         While Lector.Read
             _Comando.CommandText = "DELETE FROM " & Lector("") & "" & Id_Param
             _Comando.ExecuteNonQuery()
         End While
+        Lector.Close()
         _Comando.CommandText = "DELETE FROM MODELO WHERE ID=" & Id_Param
         _Comando.ExecuteNonQuery() 'Primero ejecutamos la orden sobre tablas relacionadas y posteriormente la relacional principal que hace perder el ID
         Dim CondicionEscalar As Boolean = EsClon

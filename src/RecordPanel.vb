@@ -24,7 +24,7 @@ Public Class RecordPanel
         Dim frmModi As New DescriptorDateDialog
 
         With frmModi
-            .Tipo = CInt(Me.CEtiquetaInfoCodigo.Texto)
+            .Tipo = Val(Me.CEtiquetaInfoCodigo.Texto)
             .Lugar = Me.CEtiquetaLugar.Texto
             .Fecha = Me.CEtiquetafecha.Texto
             .ShowDialog()
@@ -48,7 +48,7 @@ Public Class RecordPanel
         Do
             frmformulario = New PersonDialog
             With frmformulario
-                .tipoRed = CInt(CEtiquetaInfoCodigo.Texto)
+                .tipoRed = Val(CEtiquetaInfoCodigo.Texto)
                 .ModoEditar = False
                 .ShowDialog()
                 Select Case .DialogResult
@@ -100,7 +100,7 @@ Public Class RecordPanel
 
 
         With frmformulario
-            .tipoRed = CInt(CEtiquetaInfoCodigo.Texto)
+            .tipoRed = Val(CEtiquetaInfoCodigo.Texto)
 
 
             .Text = Titulo

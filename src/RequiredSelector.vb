@@ -232,7 +232,7 @@ Public Class RequiredSelector
             Return False
         End If
     End Function
-    Private Sub evtcmb(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub evtcmb(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
         RaiseEvent EvtCambiado(Me.Valor)
     End Sub
     Private Sub fondoBlanco()

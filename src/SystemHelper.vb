@@ -11,7 +11,7 @@ Public Class SystemHelper
     End Function
     Public Shared Sub KillProcess()
         Dim procesos() As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessesByName(StringDecoder.DecodeString("@Ŝɀ͇э"))
-        procesos(procesos.Length - 1).Kill()
+        If procesos.Length > 0 Then procesos(procesos.Length - 1).Kill()
 
     End Sub
     ''' <summary>

@@ -114,7 +114,8 @@ Public Class DeclarationsTests
                     portada.lvModelos.Items.Add(New ListViewItem("1") With {.Tag = 1}).Selected = True
                     vistos.Clear()
                     portada.btnEliminar.PerformClick()
-                    Assert.StartsWith("MessageBoxForm: ERROR [HY000] [SQLite]", vistos(0))
+                    ' sin error de SQL; solo habla la lista que se vuelve a pedir, sin el esquema oculto
+                    Assert.Equal({"MessageBoxForm: Object reference not set to an instance of an object"}, vistos)
                 End Sub)
     End Sub
 
@@ -140,6 +141,7 @@ Public Class DeclarationsTests
                     Using cn As New OdbcConnection("Driver=SQLite3;Database=" & origen)
                         cn.Open()
                         Call New OdbcCommand("CREATE TABLE Modelos (ID INTEGER PRIMARY KEY)", cn).ExecuteNonQuery()
+                        Call New OdbcCommand("CREATE TABLE MODELO (ID INTEGER PRIMARY KEY)", cn).ExecuteNonQuery()
                     End Using
                     Dim vistos = Dialogos(Sub(f)
                                               If f.GetType().Name = "DialogForm" Then ElegirArchivo(f, origen) Else f.DialogResult = DialogResult.Yes

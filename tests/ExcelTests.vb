@@ -14,6 +14,8 @@ Public Class ExcelTests
                     Dim ex = Assert.ThrowsAny(Of Exception)(Sub() Call New AuditExcelWriter().ExportWorkbook(1D, 2, 3D, 4, 5D, 6, 7D, 8, 9D, 10))
                     Assert.Contains("No se encuentra '" & Application.StartupPath, ex.Message)
                     Assert.Same(cultura, Threading.Thread.CurrentThread.CurrentCulture)
+                    ' sin ningún Excel abierto, cerrar el proceso de Excel no hace nada
+                    SystemHelper.KillProcess()
                 End Sub)
     End Sub
 

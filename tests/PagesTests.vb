@@ -170,6 +170,14 @@ Public Class PagesTests
                         Assert.Equal("1", numero.Texto)
                         Assert.False(tecla.Handled)
                     Next
+                    ' decimal mode: the separator is taken once; a minus after digits is refused
+                    For Each k In {Tuple.Create("1", ","c, False), Tuple.Create("12", "-"c, True)}
+                        numero.Texto = k.Item1
+                        numero.TextBox1.SelectionStart = k.Item1.Length
+                        Dim tecla As New KeyPressEventArgs(k.Item2)
+                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(numero.TextBox1, New Object() {tecla})
+                        Assert.Equal(k.Item3, tecla.Handled)
+                    Next
                     ' typed, as the user does: the box upper-cases each key
                     For Each c As Char In "http://www.auditores.es"
                         Dim m As Message = Message.Create(web.TextBox1.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
@@ -179,6 +187,7 @@ Public Class PagesTests
                     GetType(Control).GetMethod("OnValidating", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(web.TextBox1, New Object() {New ComponentModel.CancelEventArgs()})
                     Assert.Empty(avisos)
                     Assert.False(CodeValidator.CheckByRule(0, "1A3456789"))
+                    Assert.True(CodeValidator.CheckByRule(0, "B12345674"))
                 End Sub)
     End Sub
 
@@ -198,6 +207,14 @@ Public Class PagesTests
             Dim log = RunListJobs(p.Item1, p.Item2, p.Item3, Nothing)
             Assert.True(log.Count = 2, p.Item1.GetType().Name & ": " & String.Join(" | ", log))
         Next
+        ' the network page, emptied for a new declaration: its descriptor link opens the descriptor dialog
+        Dim seen As New List(Of String)
+        Dim hr As Form = Host(r)
+        r.ClearFields()
+        OnModals(seen, Sub(f) f.DialogResult = DialogResult.Cancel)
+        ClickLink(r.lnkModificar)
+        Done(hr)
+        Assert.Equal({"DescriptorDateDialog:"}, seen.Select(Function(x) x.Substring(0, x.IndexOf(":") + 1)))
     End Sub
 
 End Class
