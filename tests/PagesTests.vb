@@ -149,7 +149,8 @@ Public Class PagesTests
 
     ' The rules the dialogs' input boxes rest on, on ordinary input: a date box with no bounds takes a valid date; a
     ' number box takes a second digit after a 1; a web box takes a typed address (upper-cased as it is typed) that ends
-    ' in its domain; a company code with a letter inside is invalid.
+    ' in its domain; in decimal mode the separator is taken and a minus after digits refused; a company code with a
+    ' letter inside is invalid, one that starts with its letter is valid.
     <Fact>
     Public Sub InputRules()
         RunOnUi(Sub()
@@ -158,26 +159,26 @@ Public Class PagesTests
                     h.Controls.AddRange({fecha, numero, web})
                     h.Show()
                     Dim avisos = OnDialog(Of Form)(Sub(f) f.DialogResult = DialogResult.OK, True)
+                    ' a key pressed at the end of the number box's text
+                    Dim pulsar = Function(texto As String, c As Char) As KeyPressEventArgs
+                                     numero.Texto = texto
+                                     numero.TextBox1.SelectionStart = texto.Length
+                                     Dim tecla As New KeyPressEventArgs(c)
+                                     GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(numero.TextBox1, New Object() {tecla})
+                                     Return tecla
+                                 End Function
                     fecha.Fecha = "01/02/2020"
                     fecha.ValidateDate()
                     Assert.Equal("01/02/2020", fecha.Fecha)
                     For Each tipo In {NumericTextBox.NumberType.Entero, NumericTextBox.NumberType.Decimales}
                         numero.TipoNumero = tipo
-                        numero.Texto = "1"
-                        numero.TextBox1.SelectionStart = 1
-                        Dim tecla As New KeyPressEventArgs("2"c)
-                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(numero.TextBox1, New Object() {tecla})
+                        Dim tecla = pulsar("1", "2"c)
                         Assert.Equal("1", numero.Texto)
                         Assert.False(tecla.Handled)
                     Next
                     ' decimal mode: the separator is taken once; a minus after digits is refused
-                    For Each k In {Tuple.Create("1", ","c, False), Tuple.Create("12", "-"c, True)}
-                        numero.Texto = k.Item1
-                        numero.TextBox1.SelectionStart = k.Item1.Length
-                        Dim tecla As New KeyPressEventArgs(k.Item2)
-                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(numero.TextBox1, New Object() {tecla})
-                        Assert.Equal(k.Item3, tecla.Handled)
-                    Next
+                    Assert.False(pulsar("1", ","c).Handled)
+                    Assert.True(pulsar("12", "-"c).Handled)
                     ' typed, as the user does: the box upper-cases each key
                     For Each c As Char In "http://www.auditores.es"
                         Dim m As Message = Message.Create(web.TextBox1.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
@@ -209,10 +210,11 @@ Public Class PagesTests
         Next
         ' the network page, emptied for a new declaration: its descriptor link opens the descriptor dialog
         Dim seen As New List(Of String)
-        Dim hr As Form = Host(r)
-        r.ClearFields()
+        Dim red As New RecordPanel
+        Dim hr As Form = Host(red)
+        red.ClearFields()
         OnModals(seen, Sub(f) f.DialogResult = DialogResult.Cancel)
-        ClickLink(r.lnkModificar)
+        ClickLink(red.lnkModificar)
         Done(hr)
         Assert.Equal({"DescriptorDateDialog:"}, seen.Select(Function(x) x.Substring(0, x.IndexOf(":") + 1)))
     End Sub
